@@ -133,7 +133,7 @@ Partial Public Class DM6
 
 
     End Sub
-    Private Sub timeout()
+    Private Sub timeout() Handles Timer1.Tick
         ' get clock time
         If ComP = 0 Then
             ' With ComP = 0 the display refreshes every 200 ms. Otherwise it refreshes every 2 s.

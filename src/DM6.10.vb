@@ -590,7 +590,7 @@ Partial Public Class DM6
                                     Amx(chan) = Val(dum(5))
                                     Amaj(chan) = Val(dum(6))
                                     Amnr(chan) = Val(dum(7))
-                                    Aof(chan) = Val(dum(8))
+                                    Me.Aof(chan) = Val(dum(8))
                                     Afkt(chan) = Val(dum(9))
                                     Athk(chan) = Val(dum(10))
                                     Aflt(chan) = Val(dum(11))

@@ -8,7 +8,6 @@ Partial Public Class DM6
 
     Dim aPen As Object
     Dim BPen As Object
-    Private Property Fchan As Fchan
 
     Private Sub GagePaint(sender As Object, e As System.Windows.Forms.PaintEventArgs)
 
