@@ -1,0 +1,87 @@
+Imports System.Reflection
+Imports System.Threading
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Starts the program once per test run as its own start does: the DM6 default instance on a UI
+''' thread of its own, in a run folder that holds the shipped files under the names the code opens.
+''' Tests reach the form through Ui, and its private members through reflection.
+''' </summary>
+Public Module Harness
+    Public Form As WindowsApplication1.DM6
+    Public RunDir As String
+    Public Errors As New List(Of Exception)
+    Private ready As New ManualResetEventSlim(False)
+
+    Public Function Src() As String
+        Dim d As String = AppDomain.CurrentDomain.BaseDirectory
+        Do Until Directory.Exists(Path.Combine(d, "src", "data"))
+            d = Path.GetDirectoryName(d)
+        Loop
+        Return d
+    End Function
+
+    Public Sub Start()
+        If Form IsNot Nothing Then Return
+        RunDir = Path.Combine(Path.GetTempPath(), "dm6run" & Process.GetCurrentProcess().Id)
+        Directory.CreateDirectory(RunDir)
+        File.Copy(Path.Combine(Src(), "src", "data", "DM6Cal.CSV"), Path.Combine(RunDir, "C:\Focus\DM6Cal.CSV"), True)
+        File.Copy(Path.Combine(Src(), "src", "data", "DM6.hlp"), Path.Combine(RunDir, "C:\Focus\DM6.hlp"), True)
+        Environment.CurrentDirectory = RunDir
+        Dim t As New Thread(Sub()
+                                Application.SetUnhandledExceptionMode(UnhandledExceptionMode.CatchException)
+                                AddHandler Application.ThreadException, Sub(s, e) Errors.Add(e.Exception)
+                                Form = Global.WindowsApplication1.My.MyProject.Forms.DM6
+                                AddHandler Form.Shown, Sub() ready.Set()
+                                Application.Run(Form)
+                            End Sub)
+        t.IsBackground = True
+        t.SetApartmentState(ApartmentState.STA)
+        t.Start()
+        If Not ready.Wait(60000) Then Throw New TimeoutException("DM6 did not start")
+    End Sub
+
+    ''' <summary>Runs f on the form's UI thread.</summary>
+    Public Function Ui(Of T)(f As Func(Of T)) As T
+        Start()
+        Return CType(Form.Invoke(f), T)
+    End Function
+    Public Sub Ui(a As Action)
+        Start()
+        Form.Invoke(a)
+    End Sub
+
+    Private Const Flags As BindingFlags = BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.IgnoreCase
+
+    ''' <summary>A field (or WithEvents property) of obj, by name.</summary>
+    Public Function GetF(name As String, Optional obj As Object = Nothing) As Object
+        If obj Is Nothing Then obj = Form
+        Dim fi = obj.GetType().GetField(name, Flags)
+        If fi IsNot Nothing Then Return fi.GetValue(obj)
+        Return obj.GetType().GetProperty(name, Flags).GetValue(obj)
+    End Function
+    Public Sub SetF(name As String, value As Object, Optional obj As Object = Nothing)
+        If obj Is Nothing Then obj = Form
+        Dim fi = obj.GetType().GetField(name, Flags)
+        If fi IsNot Nothing Then fi.SetValue(obj, value) Else obj.GetType().GetProperty(name, Flags).SetValue(obj, value)
+    End Sub
+    ''' <summary>Calls a method of DM6 by name on the UI thread.</summary>
+    Public Function CallM(name As String, ParamArray args() As Object) As Object
+        Return Ui(Function() Form.GetType().GetMethod(name, Flags).Invoke(Form, args))
+    End Function
+    ''' <summary>Control of DM6 or of the given form, by name.</summary>
+    Public Function Ctl(name As String, Optional frm As Object = Nothing) As Control
+        Return CType(GetF(name, frm), Control)
+    End Function
+
+    ''' <summary>Waits up to ms for cond, checked on the UI thread.</summary>
+    Public Function WaitFor(cond As Func(Of Boolean), Optional ms As Integer = 10000) As Boolean
+        Dim sw = Stopwatch.StartNew()
+        Do
+            If Ui(cond) Then Return True
+            Thread.Sleep(50)
+        Loop While sw.ElapsedMilliseconds < ms
+        Return False
+    End Function
+End Module
