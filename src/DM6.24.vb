@@ -128,8 +128,6 @@ Partial Public Class DM6
     End Sub
     Private Sub parsDAQ()
     End Sub
-    Private Sub Graf3D()
-    End Sub
     Private Sub EOLBat()
     End Sub
 End Class

@@ -29,7 +29,22 @@ Partial Class F3D
         Me.LBy = New System.Windows.Forms.ListBox()
         Me.LBz = New System.Windows.Forms.ListBox()
         Me.PB3D = New System.Windows.Forms.PictureBox()
+        Me.Lxr = New System.Windows.Forms.Label()
+        Me.TBxmn = New System.Windows.Forms.TextBox()
+        Me.TBxmx = New System.Windows.Forms.TextBox()
+        Me.Lyr = New System.Windows.Forms.Label()
+        Me.TBymn = New System.Windows.Forms.TextBox()
+        Me.TBymx = New System.Windows.Forms.TextBox()
+        Me.Lth = New System.Windows.Forms.Label()
+        Me.TRth = New System.Windows.Forms.TrackBar()
+        Me.Lph = New System.Windows.Forms.Label()
+        Me.TRph = New System.Windows.Forms.TrackBar()
+        Me.BStart = New System.Windows.Forms.Button()
+        Me.BClr = New System.Windows.Forms.Button()
+        Me.BSav = New System.Windows.Forms.Button()
         CType(Me.PB3D, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.TRth, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.TRph, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
         'Lx
@@ -93,11 +108,137 @@ Partial Class F3D
         Me.PB3D.TabIndex = 6
         Me.PB3D.TabStop = False
         '
+        'Lxr
+        '
+        Me.Lxr.AutoSize = True
+        Me.Lxr.Location = New System.Drawing.Point(12, 420)
+        Me.Lxr.Name = "Lxr"
+        Me.Lxr.TabIndex = 7
+        Me.Lxr.Text = "X min / max"
+        '
+        'TBxmn
+        '
+        Me.TBxmn.Location = New System.Drawing.Point(90, 417)
+        Me.TBxmn.Name = "TBxmn"
+        Me.TBxmn.Size = New System.Drawing.Size(60, 20)
+        Me.TBxmn.TabIndex = 8
+        Me.TBxmn.Text = "0"
+        '
+        'TBxmx
+        '
+        Me.TBxmx.Location = New System.Drawing.Point(156, 417)
+        Me.TBxmx.Name = "TBxmx"
+        Me.TBxmx.Size = New System.Drawing.Size(60, 20)
+        Me.TBxmx.TabIndex = 9
+        Me.TBxmx.Text = "100"
+        '
+        'Lyr
+        '
+        Me.Lyr.AutoSize = True
+        Me.Lyr.Location = New System.Drawing.Point(12, 446)
+        Me.Lyr.Name = "Lyr"
+        Me.Lyr.TabIndex = 10
+        Me.Lyr.Text = "Y min / max"
+        '
+        'TBymn
+        '
+        Me.TBymn.Location = New System.Drawing.Point(90, 443)
+        Me.TBymn.Name = "TBymn"
+        Me.TBymn.Size = New System.Drawing.Size(60, 20)
+        Me.TBymn.TabIndex = 11
+        Me.TBymn.Text = "0"
+        '
+        'TBymx
+        '
+        Me.TBymx.Location = New System.Drawing.Point(156, 443)
+        Me.TBymx.Name = "TBymx"
+        Me.TBymx.Size = New System.Drawing.Size(60, 20)
+        Me.TBymx.TabIndex = 12
+        Me.TBymx.Text = "100"
+        '
+        'Lth
+        '
+        Me.Lth.AutoSize = True
+        Me.Lth.Location = New System.Drawing.Point(230, 420)
+        Me.Lth.Name = "Lth"
+        Me.Lth.TabIndex = 13
+        Me.Lth.Text = "Turn"
+        '
+        'TRth
+        '
+        Me.TRth.Location = New System.Drawing.Point(270, 415)
+        Me.TRth.Maximum = 314
+        Me.TRth.Minimum = -314
+        Me.TRth.Name = "TRth"
+        Me.TRth.Size = New System.Drawing.Size(200, 45)
+        Me.TRth.TabIndex = 14
+        Me.TRth.TickFrequency = 30
+        Me.TRth.Value = 30
+        '
+        'Lph
+        '
+        Me.Lph.AutoSize = True
+        Me.Lph.Location = New System.Drawing.Point(230, 466)
+        Me.Lph.Name = "Lph"
+        Me.Lph.TabIndex = 15
+        Me.Lph.Text = "Tilt"
+        '
+        'TRph
+        '
+        Me.TRph.Location = New System.Drawing.Point(270, 461)
+        Me.TRph.Maximum = 157
+        Me.TRph.Minimum = -157
+        Me.TRph.Name = "TRph"
+        Me.TRph.Size = New System.Drawing.Size(200, 45)
+        Me.TRph.TabIndex = 16
+        Me.TRph.TickFrequency = 30
+        Me.TRph.Value = 20
+        '
+        'BStart
+        '
+        Me.BStart.Location = New System.Drawing.Point(490, 415)
+        Me.BStart.Name = "BStart"
+        Me.BStart.Size = New System.Drawing.Size(75, 23)
+        Me.BStart.TabIndex = 17
+        Me.BStart.Text = "START"
+        Me.BStart.UseVisualStyleBackColor = True
+        '
+        'BClr
+        '
+        Me.BClr.Location = New System.Drawing.Point(490, 444)
+        Me.BClr.Name = "BClr"
+        Me.BClr.Size = New System.Drawing.Size(75, 23)
+        Me.BClr.TabIndex = 18
+        Me.BClr.Text = "CLEAR"
+        Me.BClr.UseVisualStyleBackColor = True
+        '
+        'BSav
+        '
+        Me.BSav.Location = New System.Drawing.Point(490, 473)
+        Me.BSav.Name = "BSav"
+        Me.BSav.Size = New System.Drawing.Size(75, 23)
+        Me.BSav.TabIndex = 19
+        Me.BSav.Text = "SAVE"
+        Me.BSav.UseVisualStyleBackColor = True
+        '
         'F3D
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(686, 421)
+        Me.ClientSize = New System.Drawing.Size(686, 510)
+        Me.Controls.Add(Me.BSav)
+        Me.Controls.Add(Me.BClr)
+        Me.Controls.Add(Me.BStart)
+        Me.Controls.Add(Me.TRph)
+        Me.Controls.Add(Me.Lph)
+        Me.Controls.Add(Me.TRth)
+        Me.Controls.Add(Me.Lth)
+        Me.Controls.Add(Me.TBymx)
+        Me.Controls.Add(Me.TBymn)
+        Me.Controls.Add(Me.Lyr)
+        Me.Controls.Add(Me.TBxmx)
+        Me.Controls.Add(Me.TBxmn)
+        Me.Controls.Add(Me.Lxr)
         Me.Controls.Add(Me.PB3D)
         Me.Controls.Add(Me.LBz)
         Me.Controls.Add(Me.Lz)
@@ -108,6 +249,8 @@ Partial Class F3D
         Me.Name = "F3D"
         Me.Text = "3D Plot"
         CType(Me.PB3D, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.TRth, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.TRph, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)
         Me.PerformLayout()
 
@@ -119,4 +262,17 @@ Partial Class F3D
     Friend WithEvents LBy As System.Windows.Forms.ListBox
     Friend WithEvents LBz As System.Windows.Forms.ListBox
     Friend WithEvents PB3D As System.Windows.Forms.PictureBox
+    Friend WithEvents Lxr As System.Windows.Forms.Label
+    Friend WithEvents TBxmn As System.Windows.Forms.TextBox
+    Friend WithEvents TBxmx As System.Windows.Forms.TextBox
+    Friend WithEvents Lyr As System.Windows.Forms.Label
+    Friend WithEvents TBymn As System.Windows.Forms.TextBox
+    Friend WithEvents TBymx As System.Windows.Forms.TextBox
+    Friend WithEvents Lth As System.Windows.Forms.Label
+    Friend WithEvents TRth As System.Windows.Forms.TrackBar
+    Friend WithEvents Lph As System.Windows.Forms.Label
+    Friend WithEvents TRph As System.Windows.Forms.TrackBar
+    Friend WithEvents BStart As System.Windows.Forms.Button
+    Friend WithEvents BClr As System.Windows.Forms.Button
+    Friend WithEvents BSav As System.Windows.Forms.Button
 End Class
