@@ -121,13 +121,7 @@ Partial Public Class DM6
         End If
     End Sub
 
-    ' Filled in their own issues (controller protocols, 3D graph, end-of-line test).
-    Private Sub parsold()
-    End Sub
-    Private Sub ParsNew()
-    End Sub
-    Private Sub parsDAQ()
-    End Sub
+    ' Filled in their own issues (3D graph, end-of-line test).
     Private Sub Graf3D()
     End Sub
     Private Sub EOLBat()
