@@ -73,6 +73,13 @@ Public Class PortPump
     <STAThread>
     Public Shared Sub Main(argv As String())
         Dim exe = If(argv.Length > 0, argv(0), Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "DM6.exe"))
+        Dim dir = Path.GetDirectoryName(Path.GetFullPath(exe))
+        ' Assemblies the program names by string (resource readers) resolve from its own folder.
+        AddHandler AppDomain.CurrentDomain.AssemblyResolve,
+            Function(s, e)
+                Dim f = Path.Combine(dir, New AssemblyName(e.Name).Name & ".dll")
+                Return If(File.Exists(f), Assembly.LoadFrom(f), Nothing)
+            End Function
         Dim asm = Assembly.LoadFrom(Path.GetFullPath(exe))
         Dim app = asm.GetType("WindowsApplication1.My.MyApplication", True)
         Dim t As New Thread(Sub()
