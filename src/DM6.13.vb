@@ -195,7 +195,7 @@ Partial Public Class DM6
                     COMport.ReadTimeout = 100
                     ' DiscardNull must stay False: zero bytes are real data, and dropping them
                     ' would shift every offset in the 51-byte block.
-                    COMport.DiscardNull = False
+                    Try : COMport.DiscardNull = False : Catch nx As NotImplementedException : End Try ' Mono lacks DiscardNull and never drops zeros
                     COMport.Write("D")
                     Try
                         For i = 1 To 51

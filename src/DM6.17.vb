@@ -22,7 +22,7 @@ Partial Public Class DM6
         COMport.ReadTimeout = 100
         ' Zero is a valid calibration byte; with DiscardNull on, zeros would be dropped and every
         ' later byte would shift position.
-        COMport.DiscardNull = False
+        Try : COMport.DiscardNull = False : Catch nx As NotImplementedException : End Try ' Mono lacks DiscardNull and never drops zeros
         If COMport.IsOpen = True Then
             COMport.Write("p")
         End If
@@ -107,7 +107,7 @@ Partial Public Class DM6
                 ' Each byte must arrive within 100 ms; a longer gap makes ReadByte throw
                 ' TimeoutException.
                 COMport.ReadTimeout = 100
-                COMport.DiscardNull = False
+                Try : COMport.DiscardNull = False : Catch nx As NotImplementedException : End Try ' Mono lacks DiscardNull and never drops zeros
                 If COMport.IsOpen = True Then
                     COMport.Write("D")
                 End If
@@ -215,7 +215,7 @@ Partial Public Class DM6
                     COMport.DiscardInBuffer()
                 End If
                 COMport.ReadTimeout = 100
-                COMport.DiscardNull = False
+                Try : COMport.DiscardNull = False : Catch nx As NotImplementedException : End Try ' Mono lacks DiscardNull and never drops zeros
                 If COMport.IsOpen = True Then
                     COMport.Write("l")
                 End If
