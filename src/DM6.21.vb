@@ -199,14 +199,14 @@ Partial Public Class DM6
                 AOSP(AOC) = X
         End Select
     End Sub
-    Private Sub BEOL_Click()
+    Private Sub BEOL_Click() Handles FPF.EOL
         If FEOL.Visible Then
             FEOL.Hide()
         Else
             ShowEOL()
         End If
     End Sub
-    Private Sub SetEOL()
+    Private Sub SetEOL() Handles FEOL.SetEol
         EOLDB = FEOL.TBDB.Text
         EOLU = FEOL.TBU.Text
         EOLP = FEOL.TBP.Text
@@ -322,7 +322,7 @@ Partial Public Class DM6
 
 
     End Sub
-    Private Sub ShowPF()
+    Private Sub ShowPF() Handles FEOL.PFEval
         If FPF.Visible Then
             FPF.Hide()
         Else

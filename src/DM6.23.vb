@@ -47,6 +47,9 @@ Partial Public Class DM6
         Fdrive = New FDrive : Fusb = New Fusb : FDIO = New FDIO : FDOA = New FDOA : FBAT = New Fbat
         Frem = New Frem : Fother = New Fother : Fauto = New Fauto : Fol = New FOL : FOBD = New FOBD
         F3d = New F3D : FEOL = New FEOL : FPF = New FPF : FAO = New FAO : Fcan = New Fcan
+        FPF.Gpf.AllowUserToAddRows = False : FPF.Gpf.ColumnCount = 19 : FPF.Gpf.RowCount = 13 : FPF.Gpf.Columns(0).Visible = False
+        FPF.Gpf.Columns(1).HeaderText = "PHASE" : FPF.Gpf.Columns(18).HeaderText = "RESULT"
+        For j = 0 To 3 : For k = 0 To 3 : FPF.Gpf.Columns(j * 4 + 2 + k).HeaderText = {"CH", "VALUE", "CRITERIA", "LIMIT"}(k) & (j + 1).ToString : Next : Next
         For Each b In {Fcom.CBBR, Fusb.CBBR, FOBD.CBBR}
             For i = 1 To 10 : b.Items.Add(COMBaud(i).ToString) : Next
         Next

@@ -130,6 +130,4 @@ Partial Public Class DM6
     End Sub
     Private Sub Graf3D()
     End Sub
-    Private Sub EOLBat()
-    End Sub
 End Class
