@@ -121,7 +121,4 @@ Partial Public Class DM6
         End If
     End Sub
 
-    ' Filled in its own issue (end-of-line test).
-    Private Sub EOLBat()
-    End Sub
 End Class
