@@ -113,6 +113,7 @@ Partial Public Class DM6
         CLD = {Nothing, Fcan.Ld1, Fcan.LD2, Fcan.LD3, Fcan.LD4, Fcan.LD5}
 
         ' pens, colours and constants
+        prntDoc = New Printing.PrintDocument
         FATpen = New Pen(Color.Black, 8) : MEDpen = New Pen(Color.Black, 4) : FINPen = New Pen(Color.Black, 2) : LEDoff = New Pen(Color.Gray, 2)
         aPen = New Pen(Color.Red, 2) : BPen = New Pen(Color.DarkRed, 2)
         aVpen = New Pen(Color.LimeGreen, 10) : bVpen = New Pen(Color.Yellow, 10) : cVpen = New Pen(Color.Red, 10)

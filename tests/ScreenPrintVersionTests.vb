@@ -1,0 +1,78 @@
+Imports System.Threading
+
+''' <summary>
+''' Screenshot, print and version check: BScrn through its save dialog, Bprint through its print
+''' dialog to the stand-in PDF printer (CUPS queue PDF, pages in ~/PDF), and checknewver against
+''' the version file stand-in (stubs/VersionServer; .ci/run points www.dynovendor.example at 127.0.0.1).
+''' </summary>
+Public Class ScreenPrintVersionTests
+
+    ''' <summary>Clicks a button whose handler opens a modal dialog, then runs answer on the dialog's form.</summary>
+    Private Sub ClickAndAnswer(button As String, answer As Action(Of Form))
+        Form.BeginInvoke(New Action(Sub() CType(Ctl(button), Button).PerformClick()))
+        Dim dlg As Form = Nothing
+        Assert.True(WaitFor(Function()
+                                dlg = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Modal AndAlso f IsNot Form)
+                                Return dlg IsNot Nothing
+                            End Function))
+        Ui(Sub() answer(dlg))
+        Assert.True(WaitFor(Function() Not dlg.Visible))
+    End Sub
+
+    Private Function Find(Of T As Control)(parent As Control) As IEnumerable(Of T)
+        Return parent.Controls.Cast(Of Control).SelectMany(Function(c) If(TypeOf c Is T, {c}, {}).Concat(Find(Of T)(c))).Cast(Of T)()
+    End Function
+
+    <Fact>
+    Public Sub ScreenShotIsAJpgOfTheWindowsSize()
+        Harness.Start()
+        Dim jpg = Path.Combine(RunDir, "shot.JPG")
+        ClickAndAnswer("BScrn", Sub(d)
+                                    Dim save = Find(Of Button)(d).First(Function(b) b.Text = "Save")
+                                    Find(Of ComboBox)(d).First(Function(c) c.Top = save.Top).Text = jpg ' the File name box
+                                    save.PerformClick()
+                                End Sub)
+        Assert.True(WaitFor(Function() File.Exists(jpg)))
+        Using bm As New Bitmap(jpg)
+            Assert.Equal(Imaging.ImageFormat.Jpeg.Guid, bm.RawFormat.Guid)
+            Assert.Equal(Ui(Function() Form.Size), bm.Size)
+        End Using
+        Assert.Empty(Errors)
+    End Sub
+
+    <Fact>
+    Public Sub PrintWritesThePageToTheStandInPrinter()
+        Harness.Start()
+        Dim dir = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
+        Dim before = If(Directory.Exists(dir), Directory.GetFiles(dir).Length, 0)
+        ClickAndAnswer("Bprint", Sub(d)
+                                     Assert.Contains("PDF", Find(Of ComboBox)(d).First().Items.Cast(Of Object).Select(Function(o) o.ToString()))
+                                     Find(Of Button)(d).First(Function(b) b.Text = "OK").PerformClick()
+                                 End Sub)
+        Assert.True(WaitFor(Function() Directory.Exists(dir) AndAlso Directory.GetFiles(dir).Length > before, 30000))
+        Assert.Empty(Errors)
+    End Sub
+
+    <Fact>
+    Public Sub VersionNoticeShowsOnlyForADifferentVersion()
+        Harness.Start()
+        Dim www = Directory.CreateDirectory(Path.Combine(RunDir, "www")).FullName
+        Dim exe = Path.Combine(Src(), "stubs", "VersionServer", "bin", "Debug", "net48", "VersionServer.exe")
+        Using server = Process.Start(New ProcessStartInfo("mono", $"""{exe}"" ""{www}""") With {.UseShellExecute = False})
+            Try
+                Thread.Sleep(2000)
+                For Each v In {"6", "6.1"}
+                    File.WriteAllText(Path.Combine(www, "DM6.txt"), $"""{v}""" & vbCrLf)
+                    SetF("STATs", "") : SetF("vercheck", 1)
+                    CallM("checknewver", "6", "http://www.dynovendor.example/DM6.txt")
+                    Assert.Equal(0, CInt(GetF("vercheck")))
+                    Assert.True(WaitFor(Function() Ctl("TBSTAT").Text = If(v = "6", "", "Ver6.1 Free at: http://www.dynovendor.example/download.html")))
+                Next
+            Finally
+                server.Kill()
+                SetF("STATs", "")
+            End Try
+        End Using
+    End Sub
+
+End Class
