@@ -27,6 +27,8 @@ Public Class ScreenPrintVersionTests
     Public Sub ScreenShotIsAJpgOfTheWindowsSize()
         Harness.Start()
         Dim jpg = Path.Combine(RunDir, "shot.JPG")
+        Dim t0 As Single = Val(Ui(Function() Ctl("T1").Text))
+        WaitFor(Function() Val(Ctl("T1").Text) > t0 + 1) ' the window has been painted
         ClickAndAnswer("BScrn", Sub(d)
                                     Dim save = Find(Of Button)(d).First(Function(b) b.Text = "Save")
                                     Find(Of ComboBox)(d).First(Function(c) c.Top = save.Top).Text = jpg ' the File name box
@@ -36,6 +38,7 @@ Public Class ScreenPrintVersionTests
         Using bm As New Bitmap(jpg)
             Assert.Equal(Imaging.ImageFormat.Jpeg.Guid, bm.RawFormat.Guid)
             Assert.Equal(Ui(Function() Form.Size), bm.Size)
+            Assert.True(Enumerable.Range(0, 20).Count(Function(i) bm.GetPixel(i * bm.Width \ 20, bm.Height \ 2).GetBrightness() > 0.5) > 10)
         End Using
         Assert.Empty(Errors)
     End Sub
