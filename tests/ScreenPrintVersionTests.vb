@@ -47,12 +47,12 @@ Public Class ScreenPrintVersionTests
     Public Sub PrintWritesThePageToTheStandInPrinter()
         Harness.Start()
         Dim dir = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
-        Dim before = If(Directory.Exists(dir), Directory.GetFiles(dir).Length, 0)
+        Dim t0 = DateTime.Now.AddSeconds(-1)
         ClickAndAnswer("Bprint", Sub(d)
                                      Assert.Contains("PDF", Find(Of ComboBox)(d).First().Items.Cast(Of Object).Select(Function(o) o.ToString()))
                                      Find(Of Button)(d).First(Function(b) b.Text = "OK").PerformClick()
                                  End Sub)
-        Assert.True(WaitFor(Function() Directory.Exists(dir) AndAlso Directory.GetFiles(dir).Length > before, 30000))
+        Assert.True(WaitFor(Function() Directory.Exists(dir) AndAlso Directory.GetFiles(dir, "*.pdf").Any(Function(f) File.GetLastWriteTime(f) > t0), 30000))
         Assert.Empty(Errors)
     End Sub
 
