@@ -61,9 +61,9 @@ Public Class ScreenPrintVersionTests
         Harness.Start()
         Dim www = Directory.CreateDirectory(Path.Combine(RunDir, "www")).FullName
         Dim exe = Path.Combine(Src(), "stubs", "VersionServer", "bin", "Debug", "net48", "VersionServer.exe")
-        Using server = Process.Start(New ProcessStartInfo("mono", $"""{exe}"" ""{www}""") With {.UseShellExecute = False})
+        Using server = Process.Start(New ProcessStartInfo("mono", $"""{exe}"" ""{www}""") With {.UseShellExecute = False, .RedirectStandardOutput = True})
             Try
-                Thread.Sleep(2000)
+                server.StandardOutput.ReadLine() ' "Serving ...": it listens
                 For Each v In {"6", "6.1"}
                     File.WriteAllText(Path.Combine(www, "DM6.txt"), $"""{v}""" & vbCrLf)
                     SetF("STATs", "") : SetF("vercheck", 1)
@@ -72,7 +72,7 @@ Public Class ScreenPrintVersionTests
                     Assert.True(WaitFor(Function() Ctl("TBSTAT").Text = If(v = "6", "", "Ver6.1 Free at: http://www.dynovendor.example/download.html")))
                 Next
             Finally
-                server.Kill()
+                If Not server.HasExited Then server.Kill()
                 SetF("STATs", "")
             End Try
         End Using
