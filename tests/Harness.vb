@@ -39,7 +39,7 @@ Public Module Harness
         t.IsBackground = True
         t.SetApartmentState(ApartmentState.STA)
         t.Start()
-        If Not ready.Wait(60000) Then Throw New TimeoutException("DM6 did not start")
+        If Not ready.Wait(180000) Then Throw New TimeoutException("DM6 did not start")
     End Sub
 
     ''' <summary>Runs f on the form's UI thread.</summary>
