@@ -154,10 +154,10 @@ Partial Public Class DM6
     End Sub
 
     ' help system
-    Private Sub tolong0()
+    Private Sub tolong0() Handles Bhelp.Click
         helps = "GEN" : tolong() ' show general help
     End Sub
-    Private Sub tolong()
+    Private Sub tolong() Handles Fchan.help, Fcals.help, Fcom.Help, Fusb.Help, FDOA.Help, FBAT.Help, Fdrive.Help, Fauto.help, FAO.help, Fcan.Help, FEOL.Help, FPF.help, FOBD.Help, Frem.help, Fother.help
         Console.WriteLine("Seaking Help for " & helps)
         ' Calling this again while help is open closes it.
         If Fhelp.Visible = True Then
@@ -177,13 +177,13 @@ Partial Public Class DM6
             If ih >= ihm Then Fhelp.TBHlp.Text = helpt(ihm)
         End If
     End Sub
-    Private Sub HelpUp()
+    Private Sub HelpUp() Handles Fhelp.HelpUp
         ' Help topics are numbered 1 to ihm, and stepping past either end wraps around.
         ih = ih + 1 : If ih > ihm Then ih = 1
         Fhelp.Lsub.Text = helpi(ih)
         Fhelp.TBHlp.Text = helpt(ih)
     End Sub
-    Private Sub Helpdn()
+    Private Sub Helpdn() Handles Fhelp.Helpdn
         ih = ih - 1 : If ih < 1 Then ih = ihm
         Fhelp.Lsub.Text = helpi(ih)
         Fhelp.TBHlp.Text = helpt(ih)

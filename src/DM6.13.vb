@@ -8,7 +8,7 @@ Partial Public Class DM6
     ''' <summary>
     ''' File 2 is closed and CalFile is set to CalFileO before savecals runs.
     ''' </summary>
-    Private Sub Exit_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub Exit_Click(sender As System.Object, e As System.EventArgs) Handles BC16.Click
         FileClose(2)
         Console.Write("Saving Calibrations... ")
         CalFile = CalFileO
@@ -20,7 +20,7 @@ Partial Public Class DM6
         Next
         End
     End Sub
-    Private Sub BC15_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub BC15_Click(sender As System.Object, e As System.EventArgs) Handles BUTime.Click
         ' Resets the time origin so the cleared charts restart at 0.
         Tzero = time
         Chart1.ChartAreas(0).AxisX.Minimum = 0
@@ -40,8 +40,8 @@ Partial Public Class DM6
             Chart5.ResetAutoValues()
         Next i
     End Sub
-    Private Sub DM6_Load(sender As System.Object, e As System.EventArgs)
-        ' MsgBox returns 6 for Yes. Any other answer ends the program during load.
+    Private Sub DM6_Load(sender As System.Object, e As System.EventArgs) Handles Me.FormClosing
+        ' MsgBox returns 6 for Yes. Any other answer ends the program.
         tempstr = MsgBox("Save Calibrations?", MsgBoxStyle.YesNo, "Save Calibrations Check")
         If tempstr = 6 Then
             BC16.PerformClick()
@@ -157,7 +157,7 @@ Partial Public Class DM6
         End If
     End Sub
 
-    Private Sub Balarm_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub Balarm_Click(sender As System.Object, e As System.EventArgs) Handles Balarm.Click
         ' Sends "X" when alarm is 0, otherwise "x".
         If alarm = 0 Then ComOut("X") Else ComOut("x")
     End Sub
@@ -236,7 +236,7 @@ Partial Public Class DM6
                 MsgBox("Not Implemented for Protocol 1")
         End Select
     End Sub
-    Private Sub BTare_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub BTare_Click(sender As System.Object, e As System.EventArgs) Handles BTare.Click
         ComOut("Z")
         Console.WriteLine("Tare at " & Str(time.TotalSeconds))
         ' Two tare presses within 0.4 s toggle AutoTare; the button colour shows its state.
@@ -245,7 +245,7 @@ Partial Public Class DM6
         ' Updated after the test so the next press is timed from this one.
         TareTime = time.TotalSeconds
     End Sub
-    Private Sub loadchange()
+    Private Sub loadchange() Handles RBL1.CheckedChanged, RBL2.CheckedChanged, RBL3.CheckedChanged, RBL4.CheckedChanged, RBL5.CheckedChanged
         If BATon = False Then TBLOAD.Text = ""       ' emergency stop button in effect, override COM out
         Select Case True
             Case RBL1.Checked       ' percent road positon select
@@ -276,7 +276,7 @@ Partial Public Class DM6
                 BPreLoad.Text = PRELoad.ToString
         End Select
     End Sub
-    Private Sub TTLchange()
+    Private Sub TTLchange() Handles RBT1.CheckedChanged, RBT2.CheckedChanged, RBT3.CheckedChanged, RBT4.CheckedChanged, RBT5.CheckedChanged
         If BATon = False Then TBTTL.Text = ""       ' emergency stop button in effect, override COM out
         Select Case True
             Case RBT1.Checked       ' percent road positon select
@@ -303,7 +303,7 @@ Partial Public Class DM6
                 BPreTtl.Text = PRETtl.ToString
         End Select
     End Sub
-    Private Sub TTLdn()
+    Private Sub TTLdn() Handles BTTLDn.Click
         Dim newload As Single
         ' 11/30/11 Send TtL command to Controller
         Select Case True
@@ -340,7 +340,7 @@ Partial Public Class DM6
                 If MAXTtl <> MINTtl Then TrkTtl.Value = (SPttl - MINTtl) * 100 / (MAXTtl - MINTtl)
         End Select
     End Sub
-    Private Sub TTLup()
+    Private Sub TTLup() Handles BTTLUp.Click
         Dim newload As Single
         Select Case True
             Case RBT1.Checked       ' percent road positon select
@@ -377,7 +377,7 @@ Partial Public Class DM6
                 If MAXTtl <> MINTtl Then TrkTtl.Value = (SPttl - MINTtl) * 100 / (MAXTtl - MINTtl)
         End Select
     End Sub
-    Private Sub loadUP()
+    Private Sub loadUP() Handles BLOADUp.Click
         Dim newload As Single
         Select Case True
             Case RBL1.Checked       ' percent road positon select
@@ -413,7 +413,7 @@ Partial Public Class DM6
                 If MAXLoad <> MINLoad Then TrkLoad.Value = (SPload - MINLoad) * 100 / (MAXLoad - MINLoad)
         End Select
     End Sub
-    Private Sub loaddn()
+    Private Sub loaddn() Handles BLOADn.Click
         Dim newload As Single
         Select Case True
             Case RBL1.Checked       ' percent road positon select
@@ -448,7 +448,7 @@ Partial Public Class DM6
                 If MAXLoad <> MINLoad Then TrkLoad.Value = (SPload - MINLoad) * 100 / (MAXLoad - MINLoad)
         End Select
     End Sub
-    Private Sub presetload()
+    Private Sub presetload() Handles BPreLoad.Click
         Select Case True
             Case RBL1.Checked
                 TBLOAD.Text = "0" : ComOut("LM0") : TrkLoad.Value = 0
@@ -465,7 +465,7 @@ Partial Public Class DM6
                 If MAXLoad <> MINLoad Then TrkLoad.Value = (SPload - MINLoad) * 100 / (MAXLoad - MINLoad)
         End Select
     End Sub
-    Private Sub presetTtl()
+    Private Sub presetTtl() Handles BPreTtl.Click
         Select Case True
             Case RBT1.Checked
                 TBTTL.Text = "0" : TrkTtl.Value = 0 : ComOut("TM0")

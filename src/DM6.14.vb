@@ -22,7 +22,7 @@ Partial Public Class DM6
     'new
     'standards
 
-    Private Sub setload()
+    Private Sub setload() Handles BSL.Click
 
         Dim Loadp As Single, LoadR As Single
         Dim o As Boolean = True
@@ -90,7 +90,7 @@ Partial Public Class DM6
 
     End Sub
 
-    Private Sub setttl()
+    Private Sub setttl() Handles BST.Click
         Dim Ttlp As Single
         Dim o As Boolean = True
         ' As in setload, the first checked throttle button wins, and no checked button means

@@ -351,7 +351,7 @@ Partial Public Class DM6
     ''' Right click clears the four series of Chart2 and resets its automatic axes. Any other button
     ''' toggles the settings dialog. PaGr is set first because ParaClick reads row PaGr.
     ''' </summary>
-    Private Sub p1(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub p1(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Chart2.Click
         PaGr = 1
         If e.Button = Windows.Forms.MouseButtons.Right Then
             For i = 1 To 4
@@ -362,7 +362,7 @@ Partial Public Class DM6
             ParaClick()
         End If
     End Sub
-    Private Sub p2(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub p2(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Chart3.Click
         PaGr = 2
         If e.Button = Windows.Forms.MouseButtons.Right Then
             For i = 1 To 4
@@ -438,7 +438,7 @@ Partial Public Class DM6
     ''' <summary>
     ''' Same click rule as p1, for history chart 1.
     ''' </summary>
-    Private Sub Chart1_Click(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Chart1_Click(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Chart1.Click
         HGR = 1
         If e.Button = Windows.Forms.MouseButtons.Right Then
             For i = 1 To 4
@@ -449,7 +449,7 @@ Partial Public Class DM6
             HistClick()
         End If
     End Sub
-    Private Sub Chart4_Click(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Chart4_Click(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Chart4.Click
         HGR = 4
         If e.Button = Windows.Forms.MouseButtons.Right Then
             For i = 1 To 4
@@ -461,7 +461,7 @@ Partial Public Class DM6
         End If
     End Sub
 
-    Private Sub Chart5_Click(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Chart5_Click(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Chart5.Click
         HGR = 5
         If e.Button = Windows.Forms.MouseButtons.Right Then
             For i = 1 To 4

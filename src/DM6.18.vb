@@ -257,7 +257,7 @@ Partial Public Class DM6
     ''' Toggles the drive window. Either way DrvOn is cleared. Opening it reloads the schedule and
     ''' restarts time at 0 from point 1.
     ''' </summary>
-    Private Sub drivebut()
+    Private Sub drivebut() Handles BDRV.Click
         If Fdrive.Visible Then
             Fdrive.Hide()
             DrvOn = False
@@ -303,7 +303,7 @@ Partial Public Class DM6
     ''' header naming the columns; each later line is one schedule point. Quotes, spaces and tabs
     ''' are stripped and text is upper-cased first, so "Time", " T " and "t" all match.
     ''' </summary>
-    Private Sub DriveLoad()
+    Private Sub DriveLoad() Handles Fdrive.LoadDrv
         Dim dparts(20) As String
         DrVmax = 0.0
         DrvT1 = 0.0
@@ -413,7 +413,7 @@ Partial Public Class DM6
         End Try
     End Sub
 
-    Private Sub Lets_Resize(sender As System.Object, e As System.EventArgs)
+    Private Sub Lets_Resize(sender As System.Object, e As System.EventArgs) Handles Me.Resize
 
         rs.ResizeAllControls(Me)
     End Sub

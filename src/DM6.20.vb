@@ -502,7 +502,7 @@ Partial Public Class DM6
                 SPttl = Val(TBTTL.Text)
         End Select
     End Sub 'Command to move tHrottle to demand
-    Private Sub SetRem() 'Gets Remote choice, and setpoints from Remote Control Setup Box
+    Private Sub SetRem() Handles Frem.Setrem 'Gets Remote choice, and setpoints from Remote Control Setup Box
         ' Combo index is zero-based while channel numbers start at 1.
         Remch = Frem.Cbox.SelectedIndex + 1 : RemON = Frem.CBRon.Checked
         For i = 1 To 10

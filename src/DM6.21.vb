@@ -125,7 +125,7 @@ Partial Public Class DM6
         End If
 
     End Sub
-    Private Sub AOref()
+    Private Sub AOref() Handles FAO.RefAO
 
         FAO.CB1.Items.Clear()
         For i = 1 To Nch
@@ -160,7 +160,7 @@ Partial Public Class DM6
         FAO.TBKi.Text = AOI(AOC)
         FAO.TBKd.Text = AOD(AOC)
     End Sub
-    Private Sub SetAOut()
+    Private Sub SetAOut() Handles FAO.SetAO
         If FAO.RBA1.Checked Then AOMode(AOC) = 1
         If FAO.RBA2.Checked Then
             AOMode(AOC) = 2
@@ -180,7 +180,7 @@ Partial Public Class DM6
         AOD(AOC) = Val(FAO.TBKd.Text)
         FAO.Hide()
     End Sub
-    Private Sub AOspnew()
+    Private Sub AOspnew() Handles FAO.NewAOSP
         Select Case True
             Case FAO.RBA1.Checked
                 Dim X As Single = Val(FAO.TBA.Text)
@@ -199,7 +199,7 @@ Partial Public Class DM6
                 AOSP(AOC) = X
         End Select
     End Sub
-    Private Sub BEOL_Click()
+    Private Sub BEOL_Click() Handles BEOL.Click
         If FEOL.Visible Then
             FEOL.Hide()
         Else

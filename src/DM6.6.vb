@@ -227,7 +227,7 @@ Partial Public Class DM6
         End If
     End Sub
 
-    Private Sub drvautoload()
+    Private Sub drvautoload() Handles Fdrive.AutoDrvLoad
         ' The form shows the reciprocal of ATVelFact. It shows 99 when the factor is zero.
         Dim velDiv As Single = 99
         If ATVelFact <> 0 Then
@@ -255,7 +255,7 @@ Partial Public Class DM6
         Me.Fauto.Show()
     End Sub
 
-    Private Sub DrvAutoSet()
+    Private Sub DrvAutoSet() Handles Fauto.AutoDrvSet
         ATTargV = Val(Me.Fauto.TBTV.Text)
         ATTargT = Val(Me.Fauto.TBTT.Text)
         Dim velDiv As Single = Val(Me.Fauto.TBVF.Text)

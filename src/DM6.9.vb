@@ -18,7 +18,7 @@ Partial Public Class DM6
     ''' Toggles the port dialog. Each named port is tested by opening and closing it; a port that
     ''' fails to open is listed as in use.
     ''' </summary>
-    Private Sub BCom_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BCom_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BCom.Click
         Dim sp As New IO.Ports.SerialPort
         Dim s As String
         Dim slist As String
