@@ -413,7 +413,7 @@ Partial Public Class DM6
         End Try
     End Sub
 
-    Private Sub Lets_Resize(sender As System.Object, e As System.EventArgs) Handles Me.Resize
+    Private Sub Lets_Resize(sender As System.Object, e As System.EventArgs)
 
         rs.ResizeAllControls(Me)
     End Sub
