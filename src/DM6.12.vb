@@ -41,8 +41,8 @@ Partial Public Class DM6
                 End If
                 ' RenameFile throws if the target name already exists, so the previous backup is
                 ' deleted first. Only one backup generation is kept.
-                If System.IO.File.Exists(FilePath + "\" + tempstr) Then
-                    My.Computer.FileSystem.DeleteFile(FilePath & "\" & tempstr)
+                If System.IO.File.Exists(Path.Combine(FilePath, tempstr)) Then
+                    My.Computer.FileSystem.DeleteFile(Path.Combine(FilePath, tempstr))
                 End If
                 ' RenameFile takes a bare file name, not a path, so the backup stays in the same
                 ' folder as CalFile. Once this succeeds, CalFile no longer exists until the writer

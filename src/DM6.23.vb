@@ -14,7 +14,7 @@ Partial Public Class DM6
         ReDim Para(2, 5), PUP(2), Pmin(2, 5), PMax(2, 5), PUT(2), Pauto(2, 5), Pline(2, 5), Ppoint(2, 5)
         ReDim GrMn(2, 5), GRMx(2, 5), GrAuto(2, 5), GrLin(2, 5), GRPt(2, 5), GrGrid(2)
         ReDim ReadBuf(Bytes2Read), Mch1(4), Mch2(4), MOP(4), Mexp(4), Mcon1(4), Mcon2(4), OMDC(4), MDif2(4)
-        ReDim contcal(60), testb(60), helpi(500), helpt(500), V(9), FC(100), Vrem(8)
+        ReDim contcal(60), testb(60), helpi(500), helpt(500), V(9), FC(100), Vrem(10)
         ReDim DrvTime(10000), DrvSpeed(10000), DrvTtl(10000), DrvClch(10000), Drvbrek(10000), DrvGr(10000), DrvLoad(10000), Drec(2000)
         ReDim BATcmd(2000), BATarg(2000), BATlpIndx(100), BATlpCnt(100), BO(100), BU(100)
         ReDim PRFBR(10), PRFCom(10), PRFProt(10), PRFName(10), PRFinit(10), PRFOn(10), PRFAuto(10), PRFCR(10), PRFLF(10)
