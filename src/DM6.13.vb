@@ -29,10 +29,10 @@ Partial Public Class DM6
         Chart4.ChartAreas(0).AxisX.Maximum = GHT1
         Chart5.ChartAreas(0).AxisX.Minimum = 0
         Chart5.ChartAreas(0).AxisX.Maximum = GHT2
-        ' Chart1 series 0-3 and 5-8 are cleared; series 4 keeps its points.
+        ' Chart1's eight series 0-7 are cleared.
         For i = 1 To 4
             Chart1.Series(i - 1).Points.Clear()
-            Chart1.Series(4 + i).Points.Clear()
+            Chart1.Series(3 + i).Points.Clear()
             Chart1.ResetAutoValues()
             Chart4.Series(i - 1).Points.Clear()
             Chart4.ResetAutoValues()
