@@ -165,9 +165,8 @@ Public Class JoinTests
         Dim cal = Path.Combine(RunDir, "C:\Focus\DM6Cal.CSV")
         Ui(Sub()
                Dim fc = GetF("Fcals")
-               ' Mono's SerialPort.DiscardNull throws at the end of the dialog's fill (readcont)
-               Assert.Throws(Of NotImplementedException)(Sub() Btn("Bcal").PerformClick())
-               SetF("SEREnab", True) : CType(fc, Form).Show()
+               Btn("Bcal").PerformClick()
+               Assert.True(CType(fc, Form).Visible)
                Ctl("TBTL", fc).Text = "DYNO T"
                Btn("ButSet", fc).PerformClick()
                Assert.Equal("DYNO T", Ctl("LtitL").Text)
