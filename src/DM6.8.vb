@@ -20,7 +20,7 @@ Partial Public Class DM6
 
         ATFB = 10 : ATF2 = 15
         CLSLog = True
-        CalFile = "C:\Focus\DM6Cal.CSV" : CalFileO = CalFile : savefile = "C:\Focus\DM6Log.CSV"
+        CalFile = "C:\Focus\DM6Cal.CSV" : CalFileO = CalFile : savefile = "C:\Focus\DM6Log.CSV" : LogFirst = True
         dynotype1 = "UNK" : dynotype2 = "UNK" : COMs = "NOCOM"
         ANNs = ""
         Prot = 0
