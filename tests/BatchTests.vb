@@ -74,6 +74,7 @@ Public Class BatchTests
         StartBatch("rec.BAT", "LM20,0.6" & vbLf & "TM40,0.6" & vbLf & "LM30,0.6")
         WaitEnd()
         ' Stopping REC asks where to save; cancelled, it saves beside the log file as .BAT.
+        File.Delete(Path.Combine(RunDir, "C:\Focus\DM6Log.BAT"))
         Form.BeginInvoke(New Action(Sub() brec.PerformClick()))
         Dim dlg As Form = Nothing
         Assert.True(WaitFor(Function()
@@ -81,8 +82,8 @@ Public Class BatchTests
                                 Return dlg IsNot Nothing
                             End Function))
         Ui(Sub() dlg.Close())
-        Assert.True(WaitFor(Function() brec.Text = "REC"))
         Dim recorded As String = "C:\Focus\DM6Log.BAT"
+        Assert.True(WaitFor(Function() File.Exists(Path.Combine(RunDir, recorded)) AndAlso File.ReadAllText(Path.Combine(RunDir, recorded)).Contains("END")))
         Assert.StartsWith("LM 20,0.", IO.File.ReadAllLines(Path.Combine(RunDir, recorded))(0))
         Sent.Clear() : scLeft = ""
         StartBatch(recorded)
