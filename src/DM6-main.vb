@@ -157,7 +157,7 @@ Partial Public Class DM6
     Private Sub tolong0()
         helps = "GEN" : tolong() ' show general help
     End Sub
-    Private Sub tolong()
+    Private Sub tolong() Handles FOBD.Help, Fcan.Help
         Console.WriteLine("Seaking Help for " & helps)
         ' Calling this again while help is open closes it.
         If Fhelp.Visible = True Then

@@ -15,7 +15,7 @@ Partial Public Class DM6
         PRFTlast(4) = time.TotalSeconds
         PRFbuts(4).BackColor = butcol1
     End Sub
-    Private Sub setobd()
+    Private Sub setobd() Handles FOBD.OBDSet
         For i As Integer = 1 To 8
             ' Index 0 in the combo means the channel is off; other indexes index the obdL, OBDStr
             ' and OBDBytes tables. Channel i is stored in raw and Anam at slot 48+i.
@@ -35,7 +35,7 @@ Partial Public Class DM6
         PRFrate(4) = Val(FOBD.TBPing.Text)
         FOBD.Hide()
     End Sub
-    Public Sub conobd()
+    Public Sub conobd() Handles FOBD.OBDCon
         OBD = False
         If (PRFport(4).IsOpen) Then ' then close
             Console.WriteLine("CLOSING OBD")
@@ -204,7 +204,7 @@ Partial Public Class DM6
             OBDLast = time.TotalMilliseconds
         End If
     End Sub
-    Private Sub OBDSend() ' does on a button
+    Private Sub OBDSend() Handles FOBD.OBDSend ' does on a button
         PRFport(4).Write(vbCr)
         Threading.Thread.Sleep(100) ''Clean up tasks
 
@@ -218,7 +218,7 @@ Partial Public Class DM6
         FOBD.TBIn.Text = OBDRecs
 
     End Sub
-    Private Sub OBDCheckErr() '(turn off other traffic)
+    Private Sub OBDCheckErr() Handles FOBD.OBDChkErr '(turn off other traffic)
         Dim recs As String, em As Integer, works As Integer, t1 As Boolean
         ' Polling is switched off so obdprocess doesn't send pings or read the reply during the
         ' query; restoring it after the Try means it comes back even if reading fails.
@@ -328,7 +328,7 @@ Partial Public Class DM6
         End Try
         OBD = eu
     End Sub
-    Private Sub obdclearerr()
+    Private Sub obdclearerr() Handles FOBD.OBDClrErr
         Dim newob As Boolean = OBD
         If MsgBox("You sure you want to erase the Error codes, and other temporary info?", MsgBoxStyle.YesNo, "OBD CLEAR CODES") = MsgBoxResult.Yes Then
             ' OBD II Mode 04 (Clear Error & Code)

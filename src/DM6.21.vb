@@ -330,7 +330,7 @@ Partial Public Class DM6
             FPF.Show()
         End If
     End Sub
-    Private Sub SendCan()
+    Private Sub SendCan() Handles Fcan.SendCAN
         ' The button reads "CLOSE" while the port is open, so its text serves as the open state
         ' here.
         If Fcan.BOC.Text = "CLOSE" Then
@@ -342,7 +342,7 @@ Partial Public Class DM6
         End If
 
     End Sub
-    Private Sub CanOpnCls()
+    Private Sub CanOpnCls() Handles Fcan.CANO_C
         CANi = 1 + Fcan.CBCH.SelectedIndex
         If Fcan.BOC.Text = "CLOSE" Then
             Fcan.BOC.Text = "OPEN"
@@ -379,7 +379,7 @@ Partial Public Class DM6
         End If
 
     End Sub
-    Private Sub SetCan()
+    Private Sub SetCan() Handles Fcan.SetCAN
         CANauto(CANi) = Fcan.CBAuto.Checked
         CANi = 1 + Fcan.CBCH.SelectedIndex
         CANprt(CANi) = Val(Fcan.TBP.Text)
@@ -469,7 +469,7 @@ Partial Public Class DM6
     ''' <summary>
     ''' Repeats the Bcan_Click refresh for the newly selected channel.
     ''' </summary>
-    Private Sub CanChanged()
+    Private Sub CanChanged() Handles Fcan.CanCH
         CANi = 1 + Fcan.CBCH.SelectedIndex
         Fcan.CBAuto.Checked = CANauto(CANi)
         Fcan.CBCH.SelectedIndex = CANi - 1
@@ -518,7 +518,7 @@ Partial Public Class DM6
             CLD(i).Text = "VALUE"
         Next
     End Sub
-    Private Sub CanPortCh()
+    Private Sub CanPortCh() Handles Fcan.CanportChange
         ' Only the number is stored. PortName is set when the port is next opened or the dialog
         ' refreshes while closed.
         CANprt(CANi) = Val(Fcan.TBP.Text)

@@ -59,6 +59,8 @@ Partial Public Class DM6
         CANport1 = New SerialPort : CANport2 = New SerialPort : CANport3 = New SerialPort : CANport4 = New SerialPort
         PRFport = {Nothing, PRFport1, PRFport2, PRFport3, PRFport4, PRFport5, PRFport6, New SerialPort, New SerialPort, New SerialPort, New SerialPort}
         CANport = {Nothing, CANport1, CANport2, CANport3, CANport4}
+        AddHandler PRFport(1).DataReceived, AddressOf PD1 : AddHandler PRFport(2).DataReceived, AddressOf PD2 : AddHandler PRFport(3).DataReceived, AddressOf PD3
+        AddHandler PRFport(4).DataReceived, AddressOf PD4 : AddHandler PRFport(5).DataReceived, AddressOf PD5 : AddHandler PRFport(6).DataReceived, AddressOf PD6
 
         ' control arrays
         leds = {Nothing, LED1, LED2, LED3, LED4, LED5} : LedLab = {Nothing, LL1, LL2, LL3, LL4, LL5}
