@@ -113,6 +113,9 @@ Partial Public Class DM6
         CBIo = {Nothing, Fcan.TBIO1, Fcan.TBIO2, Fcan.TBIO3, Fcan.TBIO4, Fcan.TBIO5}
         CBIn = {Nothing, Fcan.TBBits1, Fcan.TBBits2, Fcan.TBBits3, Fcan.TBBits4, Fcan.TBBits5}
         CLD = {Nothing, Fcan.Ld1, Fcan.LD2, Fcan.LD3, Fcan.LD4, Fcan.LD5}
+        ' CAN channels 1..4; a data field's target is NONE or raw(57..72) (CANdch = index, read into raw(CANdch + 56)).
+        For i = 1 To 4 : Fcan.CBCH.Items.Add(i.ToString) : Next
+        For i = 1 To 5 : CACH(i).Items.Add("NONE") : For j = 57 To 72 : CACH(i).Items.Add(j.ToString) : Next : Next
 
         ' pens, colours and constants
         FATpen = New Pen(Color.Black, 8) : MEDpen = New Pen(Color.Black, 4) : FINPen = New Pen(Color.Black, 2) : LEDoff = New Pen(Color.Gray, 2)
