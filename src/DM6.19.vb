@@ -86,7 +86,7 @@ Partial Public Class DM6
     End Sub
     Private Sub obdprocess()
         Dim pos, d, e, g, h As Integer
-        If PRFport(4).BytesToRead >= 0 And OBD Then
+        If PRFport(4).BytesToRead > 0 And OBD Then ' Mono's ReadExisting waits for data when none is buffered
             FOBD.L1.Text = "DATA RECIEVED"
             OBDRecs = PRFport(4).ReadExisting()
             OBDRecs = OBDRecs.Replace(vbCr, "").Replace(vbLf, "")
@@ -232,7 +232,7 @@ Partial Public Class DM6
             OBDSends = "0101"
             PRFport(4).Write(OBDSends & vbCr)
             Threading.Thread.Sleep(CInt(PRFrate(4) * 1000)) ''Clean up tasks
-            If (PRFport(4).BytesToRead >= 0) Then
+            If (PRFport(4).BytesToRead > 0) Then
                 FOBD.L1.Text = "DATA RECIEVED"
                 OBDRecs = PRFport(4).ReadExisting()
                 recs = OBDRecs

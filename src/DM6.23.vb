@@ -115,6 +115,7 @@ Partial Public Class DM6
         CLD = {Nothing, Fcan.Ld1, Fcan.LD2, Fcan.LD3, Fcan.LD4, Fcan.LD5}
         ' CAN channels 1..4; a data field's target is NONE or raw(57..72) (CANdch = index, read into raw(CANdch + 56)).
         For i = 1 To 4 : Fcan.CBCH.Items.Add(i.ToString) : Next
+        CANi = 1 ' the CAN dialog opens on channel 1
         For i = 1 To 5 : CACH(i).Items.Add("NONE") : For j = 57 To 72 : CACH(i).Items.Add(j.ToString) : Next : Next
 
         ' pens, colours and constants

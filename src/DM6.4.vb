@@ -412,7 +412,7 @@ Partial Public Class DM6
             Dim za As Integer = k
             If k > 1 Then
                 For L = 1 To k - 1
-                    If CANprt(L) = CANprt(L) Then za = L
+                    If CANprt(L) = CANprt(k) Then za = L
                 Next L
             End If
 
@@ -429,7 +429,7 @@ Partial Public Class DM6
                 End If
                 ' ReadExisting empties the port buffer, so a second device sharing port za would
                 ' read nothing.
-                CANread(k) = CANport(za).ReadExisting ' Read incoming string
+                If CANport(za).BytesToRead > 0 Then CANread(k) = CANport(za).ReadExisting ' Read incoming string (Mono's ReadExisting waits when none is buffered)
                 ' In that case it reuses the string already read for za in this cycle.
                 If CANread(k) = "" And k > 1 Then CANread(k) = CANread(za)
                 If Fcan.SHOWall.Checked Then Fcan.Ltmp.Text = CANread(k)

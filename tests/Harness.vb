@@ -42,6 +42,13 @@ Public Module Harness
         If Not ready.Wait(60000) Then Throw New TimeoutException("DM6 did not start")
     End Sub
 
+    Private pumped As Boolean
+    ''' <summary>Attaches PortPump to the form once, so DataReceived is raised on its open ports.</summary>
+    Public Sub Pump()
+        Start()
+        If Not pumped Then PortPump.Attach(Form) : pumped = True
+    End Sub
+
     ''' <summary>Runs f on the form's UI thread.</summary>
     Public Function Ui(Of T)(f As Func(Of T)) As T
         Start()
