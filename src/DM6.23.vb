@@ -106,7 +106,9 @@ Partial Public Class DM6
         EOLFGL = {Nothing, FBAT.LG1, FBAT.LG2, FBAT.LG3, FBAT.LG4} : EOLFPL = {Nothing, FBAT.LF1, FBAT.LF2, FBAT.LF3, FBAT.LF4}
         OCBox = {Nothing, FOBD.CB1, FOBD.CB2, FOBD.CB3, FOBD.CB4, FOBD.CB5, FOBD.CB6, FOBD.CB7, FOBD.CB8}
         obdtb = {Nothing, FOBD.TextBox1, FOBD.TextBox2, FOBD.TextBox3, FOBD.TextBox4, FOBD.TextBox5, FOBD.TextBox6, FOBD.TextBox7, FOBD.TextBox8}
-        For i = 1 To 14 : obdcb(i) = New CheckBox : obdCTB(i) = New TextBox : Next
+        ' FOBD has no channel on/off boxes (a channel is off when its PID box reads NONE), so the boxes
+        ' Bobd_Click copies into OBDCHon when the window closes stay checked: closing keeps the channels.
+        For i = 1 To 14 : obdcb(i) = New CheckBox With {.Checked = True} : obdCTB(i) = New TextBox : Next
         For i = 1 To 8 : OCBox(i).Items.AddRange(obdL) : Next
         CACH = {Nothing, Fcan.CBD1, Fcan.CBD2, Fcan.CBD3, Fcan.CBD4, Fcan.CBD5}
         CBYo = {Nothing, Fcan.TBBO1, Fcan.TBBO2, Fcan.TBBO3, Fcan.TBBO4, Fcan.TBBO5}

@@ -176,13 +176,13 @@ Public Class PeripheralTests
             Assert.Contains("ATSP0", Heard("ATE0"))
             Heard("010C0D05" & vbCr)
             Send("41 0C 1A F8 0D 32 05 7B " & vbCr & vbCr & ">")
-            Assert.True(WaitFor(Function() Raw(49) = 1726 AndAlso Raw(50) = 50 AndAlso Raw(51) = 83))
+            Assert.True(WaitFor(Function() Raw(49) = 1726 AndAlso Raw(50) = 50 AndAlso Raw(51) = 83), "first " & Ui(Function() Raw(49) & " " & Fobd("TBIn").Text))
             Assert.True(WaitFor(Function() Fobd("TextBox1").Text = "1726"))
             ' Closing the window with its button keeps the channels on.
             Ui(Sub() CType(Ctl("Bobd"), Button).PerformClick())
             Heard("010C0D05" & vbCr)
             Send("41 0C 0F A0 0D 14 05 50 " & vbCr & vbCr & ">")
-            Assert.True(WaitFor(Function() Raw(49) = 1000 AndAlso Raw(50) = 20 AndAlso Raw(51) = 40))
+            Assert.True(WaitFor(Function() Raw(49) = 1000 AndAlso Raw(50) = 20 AndAlso Raw(51) = 40), "after closing " & Ui(Function() Raw(49)))
             ' Trouble codes: the check answers with a message box, read and closed here as the user would.
             Ui(Sub() CType(Ctl("Bobd"), Button).PerformClick())
             Form.BeginInvoke(ClickObd("Bcheck"))
