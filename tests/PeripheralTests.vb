@@ -68,12 +68,14 @@ Public Class PeripheralTests
         Return Ctl(name, GetF("Fusb"))
     End Function
 
-    ''' <summary>The user opens peripheral d's dialog with its button, names port n, protocol and rate, and opens it.</summary>
+    ''' <summary>The user opens the peripheral's dialog with its button, saves port n, protocol and rate 1 s, and opens the port.</summary>
     Private Sub OpenPeripheral(button As String, n As Integer, prot As Integer)
         Wire(n)
         Ui(Sub()
                CType(Ctl(button), Button).PerformClick()
                Fusb("TBPort").Text = n.ToString : Fusb("TBProt").Text = prot.ToString : Fusb("TBPR").Text = "1"
+               CType(Fusb("Bsave"), Button).PerformClick()
+               CType(Ctl(button), Button).PerformClick()
                CType(Fusb("B10"), Button).PerformClick()
            End Sub)
         Assert.True(Ui(Function() Fusb("LSTAT").Text = "OPEN"))
@@ -133,6 +135,12 @@ Public Class PeripheralTests
             Assert.Equal(2.72F, Ui(Function() Raw(44)))
         Finally
             ClosePeripheral()
+            ' With no controller (COMok False) PD2 runs main on the port's thread, and main's
+            ' Timer1.Stop/Start there leaves Mono's UI timer stopped: start it again on the UI thread.
+            Ui(Sub()
+                   Dim t = CType(GetF("Timer1"), Windows.Forms.Timer)
+                   t.Stop() : t.Start()
+               End Sub)
         End Try
     End Sub
 
