@@ -62,6 +62,8 @@ Partial Public Class DM6
         CANport1 = New SerialPort : CANport2 = New SerialPort : CANport3 = New SerialPort : CANport4 = New SerialPort
         PRFport = {Nothing, PRFport1, PRFport2, PRFport3, PRFport4, PRFport5, PRFport6, New SerialPort, New SerialPort, New SerialPort, New SerialPort}
         CANport = {Nothing, CANport1, CANport2, CANport3, CANport4}
+        AddHandler PRFport(1).DataReceived, AddressOf PD1 : AddHandler PRFport(2).DataReceived, AddressOf PD2 : AddHandler PRFport(3).DataReceived, AddressOf PD3
+        AddHandler PRFport(4).DataReceived, AddressOf PD4 : AddHandler PRFport(5).DataReceived, AddressOf PD5 : AddHandler PRFport(6).DataReceived, AddressOf PD6
 
         ' control arrays
         leds = {Nothing, LED1, LED2, LED3, LED4, LED5} : LedLab = {Nothing, LL1, LL2, LL3, LL4, LL5}
@@ -107,13 +109,19 @@ Partial Public Class DM6
         EOLFGL = {Nothing, FBAT.LG1, FBAT.LG2, FBAT.LG3, FBAT.LG4} : EOLFPL = {Nothing, FBAT.LF1, FBAT.LF2, FBAT.LF3, FBAT.LF4}
         OCBox = {Nothing, FOBD.CB1, FOBD.CB2, FOBD.CB3, FOBD.CB4, FOBD.CB5, FOBD.CB6, FOBD.CB7, FOBD.CB8}
         obdtb = {Nothing, FOBD.TextBox1, FOBD.TextBox2, FOBD.TextBox3, FOBD.TextBox4, FOBD.TextBox5, FOBD.TextBox6, FOBD.TextBox7, FOBD.TextBox8}
-        For i = 1 To 14 : obdcb(i) = New CheckBox : obdCTB(i) = New TextBox : Next
+        ' FOBD has no channel on/off boxes (a channel is off when its PID box reads NONE), so the boxes
+        ' Bobd_Click copies into OBDCHon when the window closes stay checked: closing keeps the channels.
+        For i = 1 To 14 : obdcb(i) = New CheckBox With {.Checked = True} : obdCTB(i) = New TextBox : Next
         For i = 1 To 8 : OCBox(i).Items.AddRange(obdL) : Next
         CACH = {Nothing, Fcan.CBD1, Fcan.CBD2, Fcan.CBD3, Fcan.CBD4, Fcan.CBD5}
         CBYo = {Nothing, Fcan.TBBO1, Fcan.TBBO2, Fcan.TBBO3, Fcan.TBBO4, Fcan.TBBO5}
         CBIo = {Nothing, Fcan.TBIO1, Fcan.TBIO2, Fcan.TBIO3, Fcan.TBIO4, Fcan.TBIO5}
         CBIn = {Nothing, Fcan.TBBits1, Fcan.TBBits2, Fcan.TBBits3, Fcan.TBBits4, Fcan.TBBits5}
         CLD = {Nothing, Fcan.Ld1, Fcan.LD2, Fcan.LD3, Fcan.LD4, Fcan.LD5}
+        ' CAN channels 1..4; a data field's target is NONE or raw(57..72) (CANdch = index, read into raw(CANdch + 56)).
+        For i = 1 To 4 : Fcan.CBCH.Items.Add(i.ToString) : Next
+        CANi = 1 ' the CAN dialog opens on channel 1
+        For i = 1 To 5 : CACH(i).Items.Add("NONE") : For j = 57 To 72 : CACH(i).Items.Add(j.ToString) : Next : Next
 
         ' pens, colours and constants
         prntDoc = New Printing.PrintDocument
