@@ -1,0 +1,83 @@
+Imports System.Net
+Imports System.Net.Sockets
+Imports System.Threading
+
+''' <summary>The ONLINE link of Fcom against the server stand-in (stubs/Server) on 127.0.0.1.</summary>
+Public Class OnlineTests
+    Implements IDisposable
+
+    Private ReadOnly srv As Process
+    Private ReadOnly log As New List(Of String)
+    Private ReadOnly port As Integer
+
+    Public Sub New()
+        Harness.Start()
+        Dim l As New TcpListener(IPAddress.Loopback, 0) : l.Start()
+        port = CType(l.LocalEndpoint, IPEndPoint).Port : l.Stop()
+        srv = Process.Start(New ProcessStartInfo("mono", """" & Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "DynoServer.exe") & """ " & port) With {
+            .UseShellExecute = False, .RedirectStandardInput = True, .RedirectStandardOutput = True})
+        AddHandler srv.OutputDataReceived, Sub(s, e) If e.Data IsNot Nothing Then SyncLock log : log.Add(e.Data) : End SyncLock
+        srv.BeginOutputReadLine()
+        Assert.True(Seen("LISTENING"))
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        If Ui(Function() CBool(GetF("Online"))) Then Ui(Sub() Btn("BConOL").PerformClick())
+        srv.Kill() : srv.WaitForExit()
+    End Sub
+
+    Private Function Seen(text As String, Optional ms As Integer = 10000) As Boolean
+        Dim sw = Stopwatch.StartNew()
+        Do
+            SyncLock log : If log.Any(Function(x) x.Contains(text)) Then Return True
+            End SyncLock
+            Thread.Sleep(50)
+        Loop While sw.ElapsedMilliseconds < ms
+        Return False
+    End Function
+
+    Private Function Btn(name As String) As Button
+        Return CType(Ctl(name, GetF("Fcom")), Button)
+    End Function
+
+    ''' <summary>
+    ''' Opens Fcom as the COMS button does, sets the server's port, clicks ONLINE and answers the
+    ''' dyno list the server offers (DoRead's InputBox, on the read thread) with answer.
+    ''' </summary>
+    Private Function GoOnline(answer As String) As String
+        CallM("BCom_Click", Nothing, EventArgs.Empty)
+        Ui(Sub()
+               Ctl("TBIPP", GetF("Fcom")).Text = port.ToString
+               Btn("Bsave").PerformClick()
+           End Sub)
+        CallM("BCom_Click", Nothing, EventArgs.Empty)
+        Ui(Sub() Btn("BConOL").PerformClick())
+        Dim box As Form = Nothing
+        Dim sw = Stopwatch.StartNew()
+        Do While box Is Nothing AndAlso sw.ElapsedMilliseconds < 10000
+            Thread.Sleep(50)
+            box = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Text = "DYNO SELECTION")
+        Loop
+        Assert.NotNull(box)
+        Dim prompt As String = ""
+        box.Invoke(Sub()
+                       prompt = String.Join("|", box.Controls.Cast(Of Control).Select(Function(c) c.Text))
+                       box.Controls.OfType(Of TextBox).First().Text = answer
+                       box.AcceptButton.PerformClick()
+                   End Sub)
+        Return prompt
+    End Function
+
+    <Fact>
+    Public Sub OnlineConnectsWithTheCodeAnswersTheDynoListAndOfflineDisconnects()
+        Dim prompt = GoOnline("1")
+        Assert.True(Seen("RX : /CONNECT|DMDMB1"))
+        Assert.Contains("1: DYNO1", prompt)
+        Assert.True(Seen("RX DMB1: /SELECT|DYNO1"))
+        Assert.Equal("ONLINE", Ui(Function() Ctl("LOL", GetF("Fcom")).Text))
+        Ui(Sub() Btn("BConOL").PerformClick())
+        Assert.True(Seen("RX DMB1: /DISCONNECT|DM"))
+        Assert.Equal("OFFLINE", Ui(Function() Ctl("LOL", GetF("Fcom")).Text))
+        Assert.Empty(Errors)
+    End Sub
+End Class
