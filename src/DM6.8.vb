@@ -346,8 +346,10 @@ Partial Public Class DM6
                 RXraw = ""
                 rxtxt = ""
             ElseIf IPtesting = (InStr(RXraw, "/SELECT|") <> 0) Then
-                If Fol.InvokeRequired Then
-                    Fol.Invoke(New DelegateSub(AddressOf FolHide))
+                ' Fol has no handle before it is first shown, so the main form's InvokeRequired is
+                ' asked: Fol is hidden and shown on the UI thread, not created on this read thread.
+                If InvokeRequired Then
+                    Invoke(New DelegateSub(AddressOf FolHide))
                 Else
                     Fol.Hide()
                 End If
@@ -368,8 +370,8 @@ Partial Public Class DM6
                 If tempstr <> "" AndAlso Val(tempstr) <> 0 AndAlso Val(tempstr) < data.Length Then
                     SendMessage("/SELECT|" & data(Val(tempstr)))
                 End If
-                If Fol.InvokeRequired Then
-                    Fol.Invoke(New DelegateSub(AddressOf FolShow))
+                If InvokeRequired Then
+                    Invoke(New DelegateSub(AddressOf FolShow))
                 Else
                     Fol.Show()
                 End If
@@ -398,16 +400,18 @@ Partial Public Class DM6
                             Client.GetStream.BeginRead(ReadBuf, 0, Bytes2Read, AddressOf DoRead, Nothing)
                         Else
                             ' main reads the shared rxtxt, so it must be set to the current frame
-                            ' before this call.
-                            main(Nothing, Nothing)
+                            ' before this call. It runs on the UI thread, as Receiver runs it, and
+                            ' Invoke waits for it.
+                            Invoke(New MethodInvoker(Sub() main(Nothing, Nothing)))
                         End If
                     Next
                 End If
             End If
         End If
         Try
-            ' Re-arming here keeps data flowing; once the client is disconnected reading stops.
-            If Client.Connected Then Client.GetStream.BeginRead(ReadBuf, 0, Bytes2Read, AddressOf DoRead, Nothing)
+            ' Re-arming here keeps data flowing; a read of 0 bytes means the server closed the link
+            ' (as it does after /DISCONNECT), and reading stops.
+            If Client.Connected AndAlso read > 0 Then Client.GetStream.BeginRead(ReadBuf, 0, Bytes2Read, AddressOf DoRead, Nothing)
         Catch ex As Exception
             MsgBox("Got Error during INTERNET READ: " + ex.ToString + vbCr + "If this persists, CLOSE then OPEN Internet Comunications")
         End Try

@@ -18,23 +18,32 @@ Public Class OnlineTests
             .UseShellExecute = False, .RedirectStandardInput = True, .RedirectStandardOutput = True})
         AddHandler srv.OutputDataReceived, Sub(s, e) If e.Data IsNot Nothing Then SyncLock log : log.Add(e.Data) : End SyncLock
         srv.BeginOutputReadLine()
-        Assert.True(Seen("LISTENING"))
+        Expect("LISTENING")
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        If Ui(Function() CBool(GetF("Online"))) Then Ui(Sub() Btn("BConOL").PerformClick())
+        If Ui(Function() CBool(GetF("Online"))) Then
+            Ui(Sub() Btn("BConOL").PerformClick())
+            Expect("CLOSED DMB1")
+        End If
+        Ui(Sub()
+               Btn("Babort").PerformClick()
+               CType(GetF("Fol"), Form).Hide()
+           End Sub)
+        SetF("IPort", 8999)
         srv.Kill() : srv.WaitForExit()
     End Sub
 
-    Private Function Seen(text As String, Optional ms As Integer = 10000) As Boolean
+    ''' <summary>Waits for the server stand-in to print a line holding text.</summary>
+    Private Sub Expect(text As String)
         Dim sw = Stopwatch.StartNew()
         Do
-            SyncLock log : If log.Any(Function(x) x.Contains(text)) Then Return True
+            SyncLock log : If log.Any(Function(x) x.Contains(text)) Then Return
             End SyncLock
             Thread.Sleep(50)
-        Loop While sw.ElapsedMilliseconds < ms
-        Return False
-    End Function
+        Loop While sw.ElapsedMilliseconds < 10000
+        SyncLock log : Assert.Fail("server did not print " & text & ": " & String.Join(" / ", log)) : End SyncLock
+    End Sub
 
     Private Function Btn(name As String) As Button
         Return CType(Ctl(name, GetF("Fcom")), Button)
@@ -71,13 +80,30 @@ Public Class OnlineTests
     <Fact>
     Public Sub OnlineConnectsWithTheCodeAnswersTheDynoListAndOfflineDisconnects()
         Dim prompt = GoOnline("1")
-        Assert.True(Seen("RX : /CONNECT|DMDMB1"))
+        Expect("RX : /CONNECT|DMDMB1")
         Assert.Contains("1: DYNO1", prompt)
-        Assert.True(Seen("RX DMB1: /SELECT|DYNO1"))
+        Expect("RX DMB1: /SELECT|DYNO1")
         Assert.Equal("ONLINE", Ui(Function() Ctl("LOL", GetF("Fcom")).Text))
         Ui(Sub() Btn("BConOL").PerformClick())
-        Assert.True(Seen("RX DMB1: /DISCONNECT|DM"))
+        Expect("RX DMB1: /DISCONNECT|DM")
+        Expect("CLOSED DMB1")
         Assert.Equal("OFFLINE", Ui(Function() Ctl("LOL", GetF("Fcom")).Text))
+        Assert.Empty(Errors)
+    End Sub
+
+    <Fact>
+    Public Sub MessagesPassBothWaysInTheMessageWindow()
+        GoOnline("1")
+        Dim fol = GetF("Fol")
+        Assert.True(WaitFor(Function() CType(fol, Form).Visible))
+        Ui(Sub()
+               Ctl("TBSend", fol).Text = "ready for run 2"
+               CType(Ctl("Button1", fol), Button).PerformClick()
+           End Sub)
+        Expect("RX DMB1: /MESSAGE|ready for run 2")
+        srv.StandardInput.WriteLine("start the warm-up")
+        Assert.True(WaitFor(Function() Ctl("TBMsg", fol).Text.Contains("start the warm-up")))
+        Assert.Contains("ready for run 2", Ui(Function() Ctl("TBMsg", fol).Text))
         Assert.Empty(Errors)
     End Sub
 End Class

@@ -134,7 +134,8 @@ Module Server
         Dim buf As String = ""
         Dim rb(4095) As Byte
         Dim n As Integer
-        Do
+        Dim open As Boolean = True
+        Do While open
             Try
                 n = c.Tcp.GetStream().Read(rb, 0, rb.Length)
             Catch ex As Exception
@@ -142,7 +143,7 @@ Module Server
             End Try
             If n <= 0 Then Exit Do
             buf &= Encoding.UTF8.GetString(rb, 0, n)
-            Do While buf <> ""
+            Do While open AndAlso buf <> ""
                 Dim e As Integer
                 If buf.StartsWith("/") Then
                     e = {buf.IndexOf(vbCr), buf.IndexOf("/CONNECT|", 1), buf.IndexOf("/DISCONNECT|", 1),
@@ -153,7 +154,7 @@ Module Server
                 End If
                 Dim msg = buf.Substring(0, e).Trim(ChrW(10))
                 buf = buf.Substring(e).TrimStart(ChrW(13), ChrW(10))
-                If Not Handle(c, msg) Then Exit Do
+                open = Handle(c, msg)
             Loop
         Loop
         SyncLock Clients : Clients.Remove(c) : End SyncLock
