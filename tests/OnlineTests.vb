@@ -30,7 +30,7 @@ Public Class OnlineTests
                Btn("Babort").PerformClick()
                CType(GetF("Fol"), Form).Hide()
            End Sub)
-        SetF("IPort", 8999)
+        SetF("IPort", 8999) : SetF("IPTrx", True)
         srv.Kill() : srv.WaitForExit()
     End Sub
 
@@ -53,10 +53,11 @@ Public Class OnlineTests
     ''' Opens Fcom as the COMS button does, sets the server's port, clicks ONLINE and answers the
     ''' dyno list the server offers (DoRead's InputBox, on the read thread) with answer.
     ''' </summary>
-    Private Function GoOnline(answer As String) As String
+    Private Function GoOnline(answer As String, Optional receive As Boolean = False) As String
         CallM("BCom_Click", Nothing, EventArgs.Empty)
         Ui(Sub()
                Ctl("TBIPP", GetF("Fcom")).Text = port.ToString
+               CType(Ctl(If(receive, "RBRec", "RBXmit"), GetF("Fcom")), RadioButton).Checked = True
                Btn("Bsave").PerformClick()
            End Sub)
         CallM("BCom_Click", Nothing, EventArgs.Empty)
@@ -104,6 +105,16 @@ Public Class OnlineTests
         srv.StandardInput.WriteLine("start the warm-up")
         Assert.True(WaitFor(Function() Ctl("TBMsg", fol).Text.Contains("start the warm-up")))
         Assert.Contains("ready for run 2", Ui(Function() Ctl("TBMsg", fol).Text))
+        Assert.Empty(Errors)
+    End Sub
+
+    <Fact>
+    Public Sub InReceiveModeCommandsDriveTheServersDynoAndItsFramesReachTheScreen()
+        GoOnline("1", receive:=True)
+        CallM("ComOut", "TM60")
+        Expect("RX DMB1: P600")
+        Assert.True(WaitFor(Function() Val(Ctl("T2").Text) > 500 AndAlso CBool(GetF("COMok"))))
+        Assert.Equal("NM", Ui(Function() Ctl("LmodeL").Text))
         Assert.Empty(Errors)
     End Sub
 End Class

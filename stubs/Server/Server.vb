@@ -4,7 +4,7 @@
 '   the other connected clients;
 ' - takes the client's "/SELECT|<dyno>" answer; a client that chose the played dyno gets its "Z"
 '   data frames every 200 ms, computed by a small dyno model from the commands that client sends
-'   (ComOut's protocol 0 forms: M, P, S, T, R, Z, X/x);
+'   (ComOut's protocol 0 forms: M, P, S, T, R, X/x);
 ' - a client in transmit mode forwards its controller lines: they are relayed to the clients that
 '   chose that client's code, and their commands are passed on to it;
 ' - relays "/MESSAGE|" text from a client to the others, and sends each line typed on its own
@@ -32,16 +32,16 @@ Module Server
         Public Ttl As Double
         Public Rpm As Double
         Public Trq As Double
-        Public Tare As Double
+        Public LSrc As String = "N"
+        Public TSrc As String = "N"
         Public Alarm As Integer
 
         Public Sub Command(c As String)
             Dim v As Double = Val(c.Substring(1))
             Select Case c.Substring(0, 1)
-                Case "P" : Ttl = Math.Max(0, Math.Min(100, v / 10))
-                Case "M" : LMode = "M" : LSet = v / 10
-                Case "S", "T", "R" : LMode = c.Substring(0, 1) : LSet = v
-                Case "Z" : Tare = Trq
+                Case "P" : Ttl = Math.Max(0, Math.Min(100, v / 10)) : TSrc = "C"
+                Case "M" : LMode = "M" : LSet = v / 10 : LSrc = "C"
+                Case "S", "T", "R" : LMode = c.Substring(0, 1) : LSet = v : LSrc = "C"
                 Case "X" : Alarm = 1
                 Case "x" : Alarm = 0
             End Select
@@ -59,11 +59,18 @@ Module Server
             Rpm = Math.Max(0, Math.Min(10000, Rpm + (te - Trq) / 0.5 * dt * 60 / (2 * Math.PI)))
         End Sub
 
-        ''' <summary>A protocol 0 data frame: "Z" then space-separated fields.</summary>
+        ''' <summary>
+        ''' A protocol 0 data frame (README, "Controller frames"): "Z" and 27 decimal integers:
+        ''' rpm1, torque1 (0.1 N·m), load1, throttle1 (0.1 %), engine rpm, load and throttle modes,
+        ''' their set points, alarm, digital in/out, AI1..AI8 (mV), the second dyno's four, weather.
+        ''' </summary>
         Public Function Frame() As String
-            Dim f = New Object() {Rpm.ToString("F0"), (Trq - Tare).ToString("F1"), LSet.ToString("F1"), Ttl.ToString("F1"),
-                                  Rpm.ToString("F0"), 0, 0, 0, 0, 0, 0, 0, 0, Alarm, "N" & LMode, "NM"}
-            Return "Z" & String.Join(" ", f)
+            Dim i = Function(x As Double) CInt(Math.Round(x)).ToString()
+            Dim f As New List(Of String) From {i(Rpm), i(Trq * 10), i(Trq / 4 * 10), i(Ttl * 10), i(Rpm),
+                                               LSrc & LMode, TSrc & "M", i(If(LMode = "M", LSet * 10, LSet)), i(Ttl * 10), Alarm.ToString, "0", "0"}
+            For k = 1 To 8 : f.Add(i(Ttl * 50)) : Next
+            f.AddRange({"0", "0", "0", "0", "250", "1013", "500"})
+            Return "Z " & String.Join(" ", f)
         End Function
     End Class
 
