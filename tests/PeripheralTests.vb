@@ -134,13 +134,38 @@ Public Class PeripheralTests
             Thread.Sleep(300)
             Assert.Equal(2.72F, Ui(Function() Raw(44)))
         Finally
-            ClosePeripheral()
-            ' With no controller (COMok False) PD2 runs main on the port's thread, and main's
-            ' Timer1.Stop/Start there leaves Mono's UI timer stopped: start it again on the UI thread.
+            CloseEmissions()
+        End Try
+    End Sub
+    Private Sub CloseEmissions()
+        ClosePeripheral()
+        ' With no controller (COMok False) PD2 runs main on the port's thread, and main's
+        ' Timer1.Stop/Start there leaves Mono's UI timer stopped: start it again on the UI thread.
+        Ui(Sub()
+               Dim t = CType(GetF("Timer1"), Windows.Forms.Timer)
+               t.Stop() : t.Start()
+           End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub GasLineFillsTheGasChannelsAndALineWithNoOrCoAbove22IsRejected()
+        OpenPeripheral("Bemis", 22, 1)
+        Try
+            ' Text ahead of "Gas" is dropped; 5-character columns CO2, CO, O2, NO, THC, flow, pressure.
+            Send("#1 Gas 13.51.500 4.000.012  150 25.6101.3" & vbCr)
+            Assert.True(WaitFor(Function() Raw(48) = 101.3F), "pressure " & Ui(Function() Raw(48)))
             Ui(Sub()
-                   Dim t = CType(GetF("Timer1"), Windows.Forms.Timer)
-                   t.Stop() : t.Start()
+                   Assert.Equal(13.5F, Raw(45)) : Assert.Equal(1.5F, Raw(44)) : Assert.Equal(4.0F, Raw(46))
+                   Assert.Equal(0.012F, Raw(43)) : Assert.Equal(150.0F, Raw(47))
                End Sub)
+            Send("Gas 12.023.00 5.000.010  140 20.0 99.0" & vbCr)
+            Dim p2 = CType(GetF("PRFport2"), SerialPort)
+            Assert.True(WaitFor(Function() p2.BytesToRead = 0))
+            Thread.Sleep(300)
+            Assert.Equal(101.3F, Ui(Function() Raw(48)))
+            Assert.Equal(1.5F, Ui(Function() Raw(44)))
+        Finally
+            CloseEmissions()
         End Try
     End Sub
 
