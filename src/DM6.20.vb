@@ -144,9 +144,10 @@ Partial Public Class DM6
             System.Console.Write("done. ")
         Catch ex As Exception
         End Try
-        ' Runs after every port 2 event whenever COMok is False, even if no frame was read.
+        ' Runs after every port 2 event whenever COMok is False, even if no frame was read. It runs
+        ' on the UI thread, as Receiver runs it, and Invoke waits for it.
         If Not COMok Then
-            Call Main(Nothing, Nothing)
+            Invoke(New MethodInvoker(Sub() Main(Nothing, Nothing)))
         End If
     End Sub
 

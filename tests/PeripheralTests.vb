@@ -134,17 +134,8 @@ Public Class PeripheralTests
             Thread.Sleep(300)
             Assert.Equal(2.72F, Ui(Function() Raw(44)))
         Finally
-            CloseEmissions()
+            ClosePeripheral()
         End Try
-    End Sub
-    Private Sub CloseEmissions()
-        ClosePeripheral()
-        ' With no controller (COMok False) PD2 runs main on the port's thread, and main's
-        ' Timer1.Stop/Start there leaves Mono's UI timer stopped: start it again on the UI thread.
-        Ui(Sub()
-               Dim t = CType(GetF("Timer1"), Windows.Forms.Timer)
-               t.Stop() : t.Start()
-           End Sub)
     End Sub
 
     <Fact>
@@ -165,7 +156,7 @@ Public Class PeripheralTests
             Assert.Equal(101.3F, Ui(Function() Raw(48)))
             Assert.Equal(1.5F, Ui(Function() Raw(44)))
         Finally
-            CloseEmissions()
+            ClosePeripheral()
         End Try
     End Sub
 

@@ -3,7 +3,7 @@
 ' ending in CR (LF ignored) and answers each with its reply, CR, CR and the ">" prompt, echoing
 ' the command first until "ATE0". AT commands: ATZ (reset, reports the version), ATE0/ATE1 (echo),
 ' any other AT command "OK". Mode 01 ("01" and up to six PIDs, e.g. "010C0D") answers
-' "41 0C 1A F8 0D 32" with the car's values now for each PID it knows (00 supported PIDs, 01
+' "41 0C 1A F8 0D 32 " with the car's values now for each PID it knows (00 supported PIDs, 01
 ' status, 04 05 0A 0B 0C 0D 0E 0F 10 11 14 15 33 44), "NO DATA" if none. Mode 03 lists the stored
 ' trouble codes ("43" and two bytes per code, padded to three codes per line), mode 04 clears them
 ' ("44"); status PID 01 reports the MIL and the number of codes stored.
@@ -44,6 +44,8 @@ Namespace Devices
                 Else
                     r = "?"
                 End If
+                ' As an ELM327 does, each data byte of a reply ("41 ...", "43 ...", "44") ends with a space.
+                If r.StartsWith("4") Then r &= " "
                 l.Send(If(echo, raw & vbCr, "") & r & vbCr & vbCr & ">")
             Loop
         End Sub
