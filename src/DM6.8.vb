@@ -362,9 +362,9 @@ Partial Public Class DM6
                     temptxt = temptxt & vbCr & Str(i).Trim & ": " & data(i)
                 Next
 
-                ' The InputBox runs on the read thread, and the next read is only started after
-                ' the operator answers.
-                tempstr = InputBox("Select Which Dyno you'd like to use. 0 to Exit" + temptxt + vbCr, "DYNO SELECTION", "1")
+                ' The InputBox runs on the UI thread while the read thread waits, so the next read
+                ' is only started after the operator answers.
+                tempstr = Invoke(Function() InputBox("Select Which Dyno you'd like to use. 0 to Exit" + temptxt + vbCr, "DYNO SELECTION", "1"))
                 ' An empty answer, 0 or non-numeric text sends nothing; Val("2") sends "/SELECT|"
                 ' plus data(2).
                 If tempstr <> "" AndAlso Val(tempstr) <> 0 AndAlso Val(tempstr) < data.Length Then

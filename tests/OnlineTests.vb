@@ -51,7 +51,7 @@ Public Class OnlineTests
 
     ''' <summary>
     ''' Opens Fcom as the COMS button does, sets the server's port, clicks ONLINE and answers the
-    ''' dyno list the server offers (DoRead's InputBox, on the read thread) with answer.
+    ''' dyno list the server offers (DoRead's InputBox) with answer.
     ''' </summary>
     Private Function GoOnline(answer As String, Optional receive As Boolean = False) As String
         CallM("BCom_Click", Nothing, EventArgs.Empty)
@@ -66,7 +66,7 @@ Public Class OnlineTests
         Dim sw = Stopwatch.StartNew()
         Do While box Is Nothing AndAlso sw.ElapsedMilliseconds < 10000
             Thread.Sleep(50)
-            box = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Text = "DYNO SELECTION")
+            box = Ui(Function() Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Text = "DYNO SELECTION"))
         Loop
         Assert.NotNull(box)
         Dim prompt As String = ""
@@ -111,6 +111,7 @@ Public Class OnlineTests
     <Fact>
     Public Sub InReceiveModeCommandsDriveTheServersDynoAndItsFramesReachTheScreen()
         GoOnline("1", receive:=True)
+        Expect("RX DMB1: /SELECT|DYNO1")
         CallM("ComOut", "TM60")
         Expect("RX DMB1: P600")
         Assert.True(WaitFor(Function() Val(Ctl("T2").Text) > 500 AndAlso CBool(GetF("COMok"))))
