@@ -10,6 +10,10 @@ Public Class BatchTests
 
     Public Sub New()
         Harness.Start()
+        ' The speed limits (U/O) compare with the dyno speeds, which no frame sets in this run.
+        Ui(Sub()
+               SetF("speed1", 0F) : SetF("Speed2", 0F)
+           End Sub)
     End Sub
 
     ' After a tick, SC holds what Receiver left of the previous tick's queue plus this tick's commands.

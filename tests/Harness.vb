@@ -40,6 +40,8 @@ Public Module Harness
         t.SetApartmentState(ApartmentState.STA)
         t.Start()
         If Not ready.Wait(180000) Then Throw New TimeoutException("DM6 did not start")
+        ' Lets the start settle (first paints and timer ticks) before a test drives the program.
+        WaitFor(Function() Val(Ctl("T1").Text) > 1, 30000)
     End Sub
 
     Private pumped As Boolean
