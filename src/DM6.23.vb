@@ -135,10 +135,8 @@ Partial Public Class DM6
 
         defaults()
         loadcals()
-        For gi = 1 To 3
-            GageTicks()
-            AddHandler gage(gi).Paint, AddressOf GagePaint
-        Next
+        ' loadcals has drawn the gauge faces (scrnref runs GageTicks for each).
+        For gi = 1 To 3 : AddHandler gage(gi).Paint, AddressOf GagePaint : Next
         For vi = 1 To 2 : AddHandler Vert(vi).Paint, AddressOf Vert_Paint : Next
         AddHandler Fchan.PB1.Paint, AddressOf fgpaint
         If ComP <> 0 Then opencoms()
