@@ -1,5 +1,5 @@
 ''' <summary>
-''' The road-load buttons and the history chart against the controller stand-in (link as in ControllerTests).
+''' The road-load buttons, the history chart and the calibration window's Send, Burn and Read against the controller stand-in (link as in ControllerTests).
 ''' </summary>
 Public Class ControllerTests2
     Inherits ControllerLink
@@ -41,5 +41,57 @@ Public Class ControllerTests2
                            Dim ch = CType(GetF("GH"), Integer())(2), p = series()(1).Points.Last()
                            Return a(ch) <> 0 AndAlso Math.Abs(p.YValues(0) - 100 * (a(ch) - mn(ch)) / (mx(ch) - mn(ch))) < 0.01
                        End Function))
+    End Sub
+    ''' <summary>Runs body with the calibration window shown, then puts its ppr and torque fields back.</summary>
+    Private Sub WithFcals(body As Action(Of Object))
+        Link(0)
+        Assert.True(WaitFor(Function() GetF("COMok")))
+        Dim fc = GetF("Fcals")
+        Dim keep = Ui(Function() {Ctl("TBppr1", fc).Text, Ctl("TBTcal1", fc).Text})
+        Ui(Sub() CType(fc, Form).Show())
+        Try
+            body(fc)
+        Finally
+            Ui(Sub()
+                   Ctl("TBppr1", fc).Text = keep(0) : Ctl("TBTcal1", fc).Text = keep(1)
+                   CType(fc, Form).Hide()
+               End Sub)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub FcalsSendAndBurnStoreTheFieldsInTheController()
+        Dim eeprom = Path.Combine(RunDir, "COM3.dev.eeprom")
+        WithFcals(Sub(fc)
+                      Try
+                          Assert.Empty(ClickThrough("ButRead", fc))
+                          Ui(Sub()
+                                 Ctl("TBppr1", fc).Text = "30" : Ctl("TBTcal1", fc).Text = "1234"
+                             End Sub)
+                          Assert.Empty(ClickThrough("ButSend", fc))
+                          Assert.Empty(ClickThrough("ButBurn", fc))
+                          Assert.True(WaitFor(Function() File.Exists(eeprom)))
+                          Threading.Thread.Sleep(100)
+                          Dim b = File.ReadAllBytes(eeprom)
+                          Assert.Equal(New Byte() {30, 210, 4}, {b(1), b(3), b(4)}) ' 1234 = 4 * 256 + 210
+                          Ui(Sub()
+                                 Ctl("TBppr1", fc).Text = "0" : Ctl("TBTcal1", fc).Text = "0"
+                             End Sub)
+                          Assert.Empty(ClickThrough("ButRead", fc))
+                          Assert.Equal({"30", "1234"}, Ui(Function() {Ctl("TBppr1", fc).Text, Ctl("TBTcal1", fc).Text}))
+                      Finally
+                          File.Delete(eeprom)
+                      End Try
+                  End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub FcalsReadReportsABadChecksum()
+        WithFcals(Sub(fc)
+                      dev.StandardInput.WriteLine("noise") : dev.StandardInput.Flush()
+                      Dim boxes = ClickThrough("ButRead", fc)
+                      Assert.Single(boxes)
+                      Assert.StartsWith("Bad Read from Controller", boxes(0))
+                  End Sub)
     End Sub
 End Class

@@ -84,6 +84,31 @@ Public Module Harness
         Return CType(GetF(name, frm), Control)
     End Function
 
+    ''' <summary>
+    ''' Clicks a button of a shown form without waiting on its handler, closes every modal box the
+    ''' handler opens and returns their texts, so an unexpected box fails a test instead of hanging it.
+    ''' </summary>
+    Public Function ClickThrough(name As String, frm As Object) As List(Of String)
+        Dim texts As New List(Of String), done As New ManualResetEventSlim(False)
+        Form.BeginInvoke(New Action(Sub()
+                                        Try
+                                            CType(GetF(name, frm), Button).PerformClick()
+                                        Finally
+                                            done.Set()
+                                        End Try
+                                    End Sub))
+        Do Until done.Wait(50)
+            Ui(Sub()
+                   For Each box In Application.OpenForms.Cast(Of Form).Where(Function(f) f.Modal AndAlso f IsNot Form).ToList()
+                       Dim fi = box.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)
+                       texts.Add(If(fi IsNot Nothing, CStr(fi.GetValue(box)), box.Text))
+                       box.Close()
+                   Next
+               End Sub)
+        Loop
+        Return texts
+    End Function
+
     ''' <summary>Waits up to ms for cond, checked on the UI thread.</summary>
     Public Function WaitFor(cond As Func(Of Boolean), Optional ms As Integer = 10000) As Boolean
         Dim sw = Stopwatch.StartNew()
