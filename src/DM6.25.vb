@@ -8,15 +8,9 @@ Partial Public Class DM6
     ''' single spaces. A frame of any other shape leaves COMok False and changes nothing.
     ''' </summary>
     Private Sub parsold()
-        Dim fl() As String = rxtxt.Trim.Split(" "c)
-        rxtxt = ""
-        If fl.Length <> 28 OrElse fl(0) <> "Z" Then Return
-        Dim v(27) As Single
-        For i = 1 To 27
-            If i = 6 Or i = 7 Then Continue For
-            If Not Integer.TryParse(fl(i), v(i)) Then Return
-        Next
-        ParsFrame(fl, v)
+        Dim fl() As String = Nothing
+        Dim v() As Single = Fields(27, True, NumberStyles.Integer, fl)
+        If v IsNot Nothing Then ParsFrame(fl, v)
     End Sub
 
     ''' <summary>
@@ -24,16 +18,10 @@ Partial Public Class DM6
     ''' the low seven bits of the sum of the character codes before its separating space.
     ''' </summary>
     Private Sub ParsNew()
-        Dim tx As String = rxtxt.Trim
-        Dim fl() As String = tx.Split(" "c)
-        rxtxt = ""
-        If fl.Length <> 29 OrElse fl(0) <> "Z" Then Return
-        Dim v(28) As Single, n As Integer
-        For i = 1 To 28
-            If i = 6 Or i = 7 Then Continue For
-            If Not Integer.TryParse(fl(i), NumberStyles.AllowHexSpecifier, Nothing, n) Then Return
-            v(i) = n
-        Next
+        Dim fl() As String = Nothing
+        Dim v() As Single = Fields(28, True, NumberStyles.AllowHexSpecifier, fl)
+        If v Is Nothing Then Return
+        Dim tx As String = String.Join(" ", fl)
         Dim chk As Integer = 0
         For Each c In tx.Substring(0, tx.LastIndexOf(" "c)) : chk += Asc(c) : Next
         If (chk And 127) <> v(28) Then Return
@@ -46,13 +34,8 @@ Partial Public Class DM6
     ''' pressure and humidity (tenths).
     ''' </summary>
     Private Sub parsDAQ()
-        Dim fl() As String = rxtxt.Trim.Split(" "c)
-        rxtxt = ""
-        If fl.Length <> 18 OrElse fl(0) <> "Z" Then Return
-        Dim v(17) As Single
-        For i = 1 To 17
-            If Not Integer.TryParse(fl(i), v(i)) Then Return
-        Next
+        Dim v() As Single = Fields(17, False, NumberStyles.Integer, Nothing)
+        If v Is Nothing Then Return
         raw(2) = v(1) : raw(3) = (v(2) - trqtare1) / 10 * If(TrqPol, -1, 1) : raw(8) = v(3)
         For i = 1 To 8 : raw(8 + i) = v(3 + i) / 1000 : Next
         raw(21) = v(12) : raw(26) = v(13) : raw(27) = (v(14) - trqtare2) / 10
@@ -60,6 +43,24 @@ Partial Public Class DM6
         Derive()
         COMok = True
     End Sub
+
+    ''' <summary>
+    ''' Takes the received line out of rxtxt and splits it at single spaces into fl: "Z" and n
+    ''' integer fields in the given style, returned by position (1 to n). With modes, fields 6 and 7
+    ''' are the load and throttle modes and stay text. Nothing when the line has another shape.
+    ''' </summary>
+    Private Function Fields(n As Integer, modes As Boolean, style As NumberStyles, ByRef fl() As String) As Single()
+        fl = rxtxt.Trim.Split(" "c)
+        rxtxt = ""
+        If fl.Length <> n + 1 OrElse fl(0) <> "Z" Then Return Nothing
+        Dim v(n) As Single, k As Integer
+        For i = 1 To n
+            If modes AndAlso (i = 6 Or i = 7) Then Continue For
+            If Not Integer.TryParse(fl(i), style, Nothing, k) Then Return Nothing
+            v(i) = k
+        Next
+        Return v
+    End Function
 
     ''' <summary>
     ''' Fields of a protocol 0/1 frame into raw(), modes, set points and alarm.
