@@ -13,9 +13,6 @@ Public Class Resizer
     Private OrigSize As Size
     Private Recorded As Boolean
 
-    Public Sub New()
-    End Sub
-
     Public Sub ResizeAllControls(ByVal thisForm As Control)
         ' A minimized form has a zero ClientSize; then nothing is recorded or scaled.
         If thisForm.ClientSize.Width = 0 Or thisForm.ClientSize.Height = 0 Then Exit Sub
