@@ -4,10 +4,9 @@
 Public Class ControllerTests2
     Inherits ControllerLink
 
-    Private Function Click(name As String, Optional frm As Object = Nothing) As Object
-        Ui(Sub() CType(GetF(name, frm), Button).PerformClick())
-        Return Nothing
-    End Function
+    Private Sub Click(name As String)
+        Ui(Sub() CType(GetF(name), Button).PerformClick())
+    End Sub
     Private Sub Road(v() As Object)
         Ui(Sub()
                SetF("RLf1", v(0)) : SetF("RLa1", v(1)) : SetF("RLm1", v(2))

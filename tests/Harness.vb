@@ -100,13 +100,18 @@ Public Module Harness
         Do Until done.Wait(50)
             Ui(Sub()
                    For Each box In Application.OpenForms.Cast(Of Form).Where(Function(f) f.Modal AndAlso f IsNot Form).ToList()
-                       Dim fi = box.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)
-                       texts.Add(If(fi IsNot Nothing, CStr(fi.GetValue(box)), box.Text))
+                       texts.Add(BoxText(box))
                        box.Close()
                    Next
                End Sub)
         Loop
         Return texts
+    End Function
+
+    ''' <summary>The message of a message box (Mono keeps it in msgbox_text), else the form's title.</summary>
+    Public Function BoxText(box As Form) As String
+        Dim fi = box.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)
+        Return If(fi IsNot Nothing, CStr(fi.GetValue(box)), box.Text)
     End Function
 
     ''' <summary>Waits up to ms for cond, checked on the UI thread.</summary>

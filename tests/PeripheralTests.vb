@@ -219,7 +219,7 @@ Public Class PeripheralTests
                                     box = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Text = "OBD ERRORS")
                                     Return box IsNot Nothing
                                 End Function, 15000))
-            Dim msg = Ui(Function() CStr(box.GetType().GetField("msgbox_text", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(box)))
+            Dim msg = Ui(Function() BoxText(box))
             Ui(Sub() box.Close())
             Assert.Contains("MIL: 1 Errors: 3", msg)
             Assert.Contains("P0133 C1321 B0107", msg)
