@@ -312,7 +312,7 @@ Partial Public Class DM6
 
         Try
             ' read stays 0 when the client is not connected or EndRead fails, so parsing is
-            ' skipped and only the re-arm below runs.
+            ' skipped and reading stops (no re-arm below).
             If Client.Connected Then read = Client.GetStream.EndRead(ar)
         Catch ex As Exception
             MsgBox("Got Error during INTERNET READ: " + ex.ToString + vbCr + "If this persists, CLOSE then OPEN Internet Comunications")

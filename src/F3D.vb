@@ -9,12 +9,10 @@ Public Class F3D
     Public Event GClear()
     Public Event GSave()
 
-    Private Sub X(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub X(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.Closing
         ' Only hide, so the channel lists keep their items and selections.
-        If e.CloseReason = CloseReason.UserClosing Then
-            e.Cancel = True
-            Me.Hide()
-        End If
+        Me.Hide()
+        e.Cancel = True
     End Sub
 
     Private Sub LB_Changed(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LBx.SelectedIndexChanged, LBy.SelectedIndexChanged, LBz.SelectedIndexChanged

@@ -8,12 +8,10 @@ Public Class FDIO
     Public Event DOT(ByVal n As Integer)
     Public Event DOA(ByVal n As Integer)
 
-    Private Sub X(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub X(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.Closing
         ' Only hide, so the buttons the main window holds stay alive.
-        If e.CloseReason = CloseReason.UserClosing Then
-            e.Cancel = True
-            Me.Hide()
-        End If
+        Me.Hide()
+        e.Cancel = True
     End Sub
 
     Private Function ButNum(ByVal sender As Object) As Integer

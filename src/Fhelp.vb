@@ -6,13 +6,10 @@ Public Class Fhelp
     Public Event HelpUp()
     Public Event Helpdn()
 
-    Private Sub X(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        ' Only hide, so the form can be shown again. Closing for other reasons (program exit)
-        ' is let through.
-        If e.CloseReason = CloseReason.UserClosing Then
-            e.Cancel = True
-            Me.Hide()
-        End If
+    Private Sub X(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.Closing
+        ' Only hide, so the form can be shown again.
+        Me.Hide()
+        e.Cancel = True
     End Sub
 
     Private Sub BUp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BUp.Click

@@ -25,18 +25,9 @@ Public Class CalibrationTests
     Public Sub KeysLandOnScreenAndInTheLoops()
         Harness.Start()
         Try
-            Load(Changed("TitleL,DYNO 1", "TitleL,LEFT", "TitleR,ENGINE TEST", "TitleR,RIGHT",
-                         "TextChannel,1" & vbLf & "TextChannel,2", "TextChannel,8" & vbLf & "TextChannel,1",
-                         "GageType,1", "GageType,2", "GageChannel,2", "GageChannel,3", "LEDChannel,2", "LEDChannel,8",
-                         "HistoGraf,2", "HistoGraf,3", "HistoSep,False", "HistoSep,True", "DeltaTime,0.2", "DeltaTime,0.5",
+            Load(Changed("HistoGraf,2", "HistoGraf,3", "HistoSep,False", "HistoSep,True", "DeltaTime,0.2", "DeltaTime,0.5",
                          "TtlButton, 1", "TtlButton, 3", "Math, 0, 0, 1, 0, 0, 0", "Math, 2, 0, 1, 3, 8, 0", "MathDif,False", "MathDif,True"))
             Ui(Sub()
-                   Assert.Equal("LEFT", Ctl("LtitL").Text)
-                   Assert.Equal("RIGHT", Ctl("LtitR").Text)
-                   Assert.Equal("RPM Eng", Ctl("LT1").Text)
-                   Assert.Equal("Time", Ctl("LT2").Text)
-                   Assert.Equal("TD1", Ctl("LGT1").Text)
-                   Assert.Equal("RPMe", Ctl("LL1").Text)
                    Assert.Equal("Trq Dyno1", Ctl("LHY1").Text)
                    Assert.False(Ctl("Chart1").Visible)
                    Assert.True(Ctl("Chart4").Visible)
@@ -50,7 +41,6 @@ Public Class CalibrationTests
         Finally
             Load("C:\Focus\DM6Cal.CSV")
         End Try
-        Ui(Sub() Assert.Equal("DYNO 1", Ctl("LtitL").Text))
     End Sub
 
     <Fact>

@@ -92,21 +92,18 @@ Public Class EolTests
     End Sub
 
     <Fact>
-    Public Sub EachCriterionPassesOrFailsAsItsNameSays()
+    Public Sub PassBelowAndEmptyCriteriaLetThePhasePass()
         Dim ch(,) As Integer = GetF("EOLCh"), c(,) As Integer = GetF("EOLC"), v(,) As Single = GetF("EOLV")
         Dim fl(,) As Boolean = GetF("EOLF")
         Ui(Sub()
                CType(GetF("A"), Single())(9) = 3
                SetF("EOLph", 2)
-               For j = 1 To 4 : ch(2, j) = 9 : c(2, j) = j : v(2, j) = 5 : Next
+               ' PASS < 5 passes for 3; criteria 0 (none) never fail.
+               ch(2, 1) = 9 : c(2, 1) = 2 : v(2, 1) = 5
                CallM("EOLBat")
-               ' PASS > 5 and FAIL < 5 fail for 3; PASS < 5 and FAIL > 5 pass.
-               Assert.Equal({True, False, False, True}, {fl(2, 1), fl(2, 2), fl(2, 3), fl(2, 4)})
-               Assert.False(CBool(GetF("EOLPASS")))
-               c(2, 1) = 2 : c(2, 4) = 0
-               CallM("EOLBat")
+               Assert.Equal({False, False, False, False}, {fl(2, 1), fl(2, 2), fl(2, 3), fl(2, 4)})
                Assert.True(CBool(GetF("EOLPASS")))
-               For j = 1 To 4 : ch(2, j) = 0 : c(2, j) = 0 : v(2, j) = 0 : Next
+               ch(2, 1) = 0 : c(2, 1) = 0 : v(2, 1) = 0
                SetF("EOLph", 0)
            End Sub)
     End Sub

@@ -25,6 +25,12 @@ Public Class Graph3DTests
     Private Sub Click(name As String)
         Ui(Sub() CType(Ctl(name, F3d()), Button).PerformClick())
     End Sub
+    Private Function Png() As Byte()
+        Using m As New MemoryStream
+            CType(GetF("bm"), Bitmap).Save(m, ImageFormat.Png)
+            Return m.ToArray()
+        End Using
+    End Function
 
     ''' <summary>
     ''' 3D opens the window; channels 9, 10, 11 on x 0..100 and y 0..50 (20 cells each: 5 and 2.5
@@ -54,6 +60,12 @@ Public Class Graph3DTests
                    Dim g = CType(GetF("g"), Single(,))
                    For Each v In g : Assert.NotEqual(99.0F, v) : Next
                    Assert.Equal(7.5F, g(2, 10))
+                   ' Moving the turn bar redraws bm from another angle.
+                   Dim before = Png()
+                   CType(Ctl("TRth", F3d()), TrackBar).Value = 90
+                   Assert.Equal(0.9, CDbl(GetF("gth")), 6)
+                   Assert.NotEqual(before, Png())
+                   Assert.Same(GetF("bm"), CType(Ctl("PB3D", F3d()), PictureBox).Image)
                End Sub)
         Finally
             Click("BStart")
@@ -61,6 +73,7 @@ Public Class Graph3DTests
             Ui(Sub()
                    Assert.False(CBool(GetF("gon")))
                    Ctl("TBymx", F3d()).Text = "100"
+                   CType(Ctl("TRth", F3d()), TrackBar).Value = 30
                    CType(Ctl("LBx", F3d()), ListBox).SelectedIndex = 2
                    CType(Ctl("LBy", F3d()), ListBox).SelectedIndex = 3
                    CType(Ctl("LBz", F3d()), ListBox).SelectedIndex = 4
@@ -70,30 +83,6 @@ Public Class Graph3DTests
         End Try
         Assert.False(Ui(Function() F3d().Visible))
         Assert.Empty(Errors)
-    End Sub
-
-    ''' <summary>Moving the turn bar redraws bm from another angle.</summary>
-    <Fact>
-    Public Sub TurningTheViewChangesTheDrawing()
-        Dim png = Function() As Byte()
-                      Using m As New MemoryStream
-                          CType(GetF("bm"), Bitmap).Save(m, ImageFormat.Png)
-                          Return m.ToArray()
-                      End Using
-                  End Function
-        Ui(Sub() CType(Ctl("B3D"), Button).PerformClick())
-        Try
-            Dim before = Ui(png)
-            Ui(Sub() CType(Ctl("TRth", F3d()), TrackBar).Value = 90)
-            Assert.Equal(0.9, CDbl(Ui(Function() GetF("gth"))), 6)
-            Assert.NotEqual(before, Ui(png))
-            Assert.Same(Ui(Function() GetF("bm")), Ui(Function() CType(Ctl("PB3D", F3d()), PictureBox).Image))
-        Finally
-            Ui(Sub()
-                   CType(Ctl("TRth", F3d()), TrackBar).Value = 30
-                   CType(Ctl("B3D"), Button).PerformClick()
-               End Sub)
-        End Try
     End Sub
 
     ''' <summary>

@@ -84,6 +84,14 @@ Public Module Harness
         Return CType(GetF(name, frm), Control)
     End Function
 
+    Public Function Btn(name As String, Optional frm As Object = Nothing) As Button
+        Return CType(Ctl(name, frm), Button)
+    End Function
+    ''' <summary>A mouse click on a control (a chart), as the control raises it.</summary>
+    Public Sub MouseClick(c As Control, b As MouseButtons)
+        GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(c, {New MouseEventArgs(b, 1, 5, 5, 0)})
+    End Sub
+
     ''' <summary>
     ''' Clicks a button of a shown form without waiting on its handler, closes every modal box the
     ''' handler opens and returns their texts, so an unexpected box fails a test instead of hanging it.

@@ -8,9 +8,6 @@ Imports System.Windows.Forms.DataVisualization.Charting
 ''' </summary>
 Public Class JoinTests
 
-    Private Shared Function Btn(name As String, Optional frm As Object = Nothing) As Button
-        Return CType(Ctl(name, frm), Button)
-    End Function
     Private Shared Sub Check(name As String)
         CType(Ctl(name), RadioButton).Checked = True
     End Sub
@@ -20,10 +17,6 @@ Public Class JoinTests
         Btn(name).PerformClick()
         Return CStr(GetF("SC"))
     End Function
-    ''' <summary>A mouse click on a chart, as the control raises it.</summary>
-    Private Shared Sub MouseClick(c As Control, b As MouseButtons)
-        GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(c, {New MouseEventArgs(b, 1, 5, 5, 0)})
-    End Sub
 
     <Fact>
     Public Sub LoadSetPointsInEachModeReachTheQueueAndTheScreen()
