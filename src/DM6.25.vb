@@ -36,9 +36,9 @@ Partial Public Class DM6
     Private Sub parsDAQ()
         Dim v() As Single = Fields(17, False, NumberStyles.Integer, Nothing)
         If v Is Nothing Then Return
-        raw(2) = v(1) : raw(3) = (v(2) - trqtare1) / 10 * If(TrqPol, -1, 1) : raw(8) = v(3)
+        raw(2) = v(1) : raw(3) = v(2) / 10 * If(TrqPol, -1, 1) : raw(8) = v(3)
         For i = 1 To 8 : raw(8 + i) = v(3 + i) / 1000 : Next
-        raw(21) = v(12) : raw(26) = v(13) : raw(27) = (v(14) - trqtare2) / 10
+        raw(21) = v(12) : raw(26) = v(13) : raw(27) = v(14) / 10
         If AutoWeather Then raw(23) = v(15) / 10 : raw(24) = v(16) / 10 : raw(25) = v(17) / 10
         Derive()
         COMok = True
@@ -70,13 +70,12 @@ Partial Public Class DM6
             If m.Length <> 2 OrElse "NC".IndexOf(m(0)) < 0 Then Return
         Next
         ModsD1 = fl(6) : ModsT1 = fl(7) : SPD1 = v(8) : SPT1 = v(9) : alarm = v(10)
-        ' Torques come in tenths of N·m before tare; the tares read from the controller's block
-        ' are in the same counts.
-        raw(2) = v(1) : raw(3) = (v(2) - trqtare1) / 10 * If(TrqPol, -1, 1)
+        ' Torques come in tenths of N·m after the controller's own tare.
+        raw(2) = v(1) : raw(3) = v(2) / 10 * If(TrqPol, -1, 1)
         raw(6) = v(3) / 10 : raw(7) = v(4) / 10 : raw(8) = v(5)
         raw(21) = v(11) : raw(22) = v(12)
         For i = 1 To 8 : raw(8 + i) = v(12 + i) / 1000 : Next
-        raw(26) = v(21) : raw(27) = (v(22) - trqtare2) / 10 : raw(30) = v(23) / 10 : raw(31) = v(24) / 10
+        raw(26) = v(21) : raw(27) = v(22) / 10 : raw(30) = v(23) / 10 : raw(31) = v(24) / 10
         If AutoWeather Then raw(23) = v(25) / 10 : raw(24) = v(26) / 10 : raw(25) = v(27) / 10
         Derive()
         COMok = True

@@ -4,9 +4,11 @@ Imports System.Windows.Forms.DataVisualization.Charting
 ''' <summary>
 ''' The buttons, chart clicks and dialog events joined in issue 4, driven as the user drives them.
 ''' With ContComPort 0 the commands wait in the SC queue, which the timer pops every 200 ms, so
-''' each click and the look at SC run in one call on the UI thread.
+''' each click and the look at SC run in one call on the UI thread. The tare test links the
+''' controller stand-in (ControllerLink) as well.
 ''' </summary>
 Public Class JoinTests
+    Inherits ControllerLink
 
     Private Shared Function Btn(name As String, Optional frm As Object = Nothing) As Button
         Return CType(Ctl(name, frm), Button)
@@ -69,6 +71,21 @@ Public Class JoinTests
 
     <Fact>
     Public Sub TareTwiceQuicklyTogglesAutoTareAndAlarmFollowsItsState()
+        ' The stand-in's load cell reads 2.0 N·m at rest; TARE has it take its tare, so its frames carry 0.
+        Link(0)
+        Assert.True(WaitFor(Function() Ctl("T3").Text = "2.0"))
+        Ui(Sub() Btn("BTare").PerformClick())
+        Dim zero = Function() Ctl("T3").Text = "0.0" AndAlso Math.Abs(CType(GetF("A"), Single())(3)) < 0.05
+        Assert.True(WaitFor(zero))
+        ' CALS' TARE tares again and reads the block, tares included, back: the screen stays at 0.
+        Dim fc = GetF("Fcals")
+        Ui(Sub()
+               SetF("TareTime", -10.0F) : CType(fc, Form).Show()
+           End Sub)
+        Assert.Empty(ClickThrough("ButCTare", fc))
+        Ui(Sub() CType(fc, Form).Hide())
+        Threading.Thread.Sleep(1000)
+        Assert.True(Ui(zero))
         Ui(Sub()
                SetF("TareTime", -10.0F)
                Assert.Equal("Z", Sent("BTare")) : Assert.False(GetF("AutoTare"))

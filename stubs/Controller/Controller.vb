@@ -222,15 +222,16 @@ Module Controller
         If thr = 0 And rpm < 5 Then rpm = 0
     End Sub
 
+    ''' <summary>One frame; torques in counts after the tares Z took.</summary>
     Function Frame() As String
         Dim di = If(rpm > 0, 1, 0) Or If(alarm <> 0, 2, 0), dout = If(load > 0, 1, 0) Or If(thr > 0, 2, 0)
         Dim spd = If(modeL = "M", spL * 10, spL), spt1 = If(modeT = "M", spT * If(prot = 1, 100, 10), spT)
         If prot = 2 Then
-            Dim d = {rpm, Counts(tabs + Zero1), rpm * 2.5, thr * 50, load * 50, 0, 0, 0, 0, 0, aout * 5, di, rpm, Counts(Zero2), 250, 990, 500}
+            Dim d = {rpm, Counts(tabs + Zero1) - tare1, rpm * 2.5, thr * 50, load * 50, 0, 0, 0, 0, 0, aout * 5, di, rpm, Counts(Zero2) - tare2, 250, 990, 500}
             Return "Z " & String.Join(" ", d.Select(Function(x) CInt(x).ToString)) & vbCr
         End If
-        Dim f = {rpm, Counts(tabs + Zero1), load * 10, thr * 10, rpm * 2.5, 0, 0, spd, spt1, alarm, di, dout,
-                 thr * 50, load * 50, 0, 0, 0, 0, 0, aout * 5, rpm, Counts(Zero2), 0, 0, 250, 990, 500}
+        Dim f = {rpm, Counts(tabs + Zero1) - tare1, load * 10, thr * 10, rpm * 2.5, 0, 0, spd, spt1, alarm, di, dout,
+                 thr * 50, load * 50, 0, 0, 0, 0, 0, aout * 5, rpm, Counts(Zero2) - tare2, 0, 0, 250, 990, 500}
         Dim s = "Z " & String.Join(" ", f.Select(Function(x) If(prot = 1, CInt(x).ToString("X"), CInt(x).ToString)))
         Dim parts = s.Split(" "c)
         parts(6) = ctlL & modeL : parts(7) = ctlT & modeT
