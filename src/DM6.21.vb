@@ -199,6 +199,10 @@ Partial Public Class DM6
                 AOSP(AOC) = X
         End Select
     End Sub
+    ''' <summary>PRESET puts the output's preset (7th field of its AnaOut line) in as a new set point.</summary>
+    Private Sub AOpreset() Handles FAO.PreAO
+        FAO.TBA.Text = AOPre(AOC) : FAO.TrkAna.Value = AOPre(AOC) : AOspnew()
+    End Sub
     Private Sub BEOL_Click() Handles BEOL.Click, FPF.EOL
         If FEOL.Visible Then
             FEOL.Hide()

@@ -129,7 +129,7 @@ Partial Public Class DM6
         aPen = New Pen(Color.Red, 2) : BPen = New Pen(Color.DarkRed, 2)
         aVpen = New Pen(Color.LimeGreen, 10) : bVpen = New Pen(Color.Yellow, 10) : cVpen = New Pen(Color.Red, 10)
         butcol0 = SystemColors.Control : butcol1 = Color.LightGreen : butcol2 = Color.LightCoral : butcol3 = Color.Yellow
-        Ver = 6.0 : maxPts = 300 : MinNum = 0.000001 : PadZ = New Padding(0) : MOps = 4 : Mch = 1 : ppr3 = 0 : RLT3 = 0 : RUT3 = 0
+        Ver = 6.0 : maxPts = 300 : MinNum = 0.000001 : PadZ = New Padding(0) : MOps = 4 : Mch = 1 : AOC = 1 : ppr3 = 0 : RLT3 = 0 : RUT3 = 0
         rs = New Resizer : rs.ResizeAllControls(Me) : AddHandler Me.Resize, AddressOf Lets_Resize
         StartTime = Now : Tzero = TimeSpan.Zero : SEREnab = True
 

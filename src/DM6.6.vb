@@ -63,6 +63,8 @@ Partial Public Class DM6
             End If
             If Fdrive.CBAT.Checked Then
                 ComOut("O0")
+            Else
+                ComOut("TM" & Str(DrvTtl(1)).Trim())
             End If
             DrvT0 = time.TotalSeconds
             Fdrive.TBL.Text = DrvLoad(1)
@@ -185,6 +187,7 @@ Partial Public Class DM6
         ' The next waypoint's load, throttle and display values are applied once its time is
         ' reached.
         If DrvT >= DrvTime(DrvI + 1) Then
+            DrvI += 1
             If DrvLoad(DrvI) <> "" Then
                 Fdrive.TBL.Text = DrvLoad(DrvI)
                 Console.WriteLine("DRIVE: LOAD " & DrvLoad(DrvI))
@@ -198,9 +201,8 @@ Partial Public Class DM6
             Fdrive.TBC.Text = CStr(DrvClch(DrvI))
             Fdrive.TBB.Text = CStr(Drvbrek(DrvI))
             Fdrive.TBG.Text = CStr(DrvGr(DrvI))
-            DrvI += 1
-            ' With repeat on, DrvT = 0 makes the start block rerun, which resends the first load
-            ' and restarts DrvT0.
+            ' With repeat on, DrvT = 0 makes the start block rerun, which resends row 1's load and
+            ' throttle and restarts DrvT0.
             If DrvT > DrvT1 Then
                 If Fdrive.CBRep.Checked Then
                     DrvT = 0

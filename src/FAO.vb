@@ -2,6 +2,7 @@ Public Class FAO
     Public Event SetAO()
     Public Event RefAO()
     Public Event NewAOSP()
+    Public Event PreAO()
     Public Event help()
     Private Sub BLOADn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BLOADn.Click
         Dim a As Integer
@@ -27,6 +28,9 @@ Public Class FAO
     End Sub
     Private Sub Babort_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Babort.Click
         RaiseEvent SetAO()
+    End Sub
+    Private Sub BPreTtl_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BPreTtl.Click
+        RaiseEvent PreAO()
     End Sub
     ''' <summary>
     ''' Runs on MouseUp rather than Scroll, so one set point goes out when the slider is released,

@@ -205,14 +205,27 @@ Public Class JoinTests
                Btn("BDRV").PerformClick()
                Assert.False(fd.Visible) : Assert.False(GetF("DrvOn"))
            End Sub)
+        ' Each row's load and throttle go out at its time, the last row's too, and the cycle ends.
+        File.WriteAllLines(drv, {"T,V,LOAD,THROTTLE", "0,0,LM10,20", "1,10,LM15,40", "2,20,LM20,60", "3,10,LM25,30", "4,0,LM0,0", "END"})
+        Ui(Sub()
+               Btn("BDRV").PerformClick() : Btn("BStart", fd).PerformClick()
+               Dim want = {"M100,P200", "M150,P400", "M200,P600", "M250,P300", "M0,P0"}
+               For k = 0 To 4
+                   SetF("DrvT0", CSng(GetF("time").TotalSeconds - k)) : SetF("SC", "") : CallM("drive")
+                   Assert.Equal(want(k), GetF("SC"))
+               Next
+               Assert.False(fd.Visible) : Assert.False(GetF("DrvOn"))
+           End Sub)
     End Sub
 
     <Fact>
     Public Sub AnalogOutputDialogSetsModeGainsAndSetPoint()
         Ui(Sub()
-               Dim fa = GetF("FAO"), aoc = CInt(GetF("AOC"))
+               Dim fa = GetF("FAO"), aoc = 1
+               Dim newsp = CType(GetType(WindowsApplication1.FAO).GetField("NewAOSPEvent", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(fa), [Delegate])
                Btn("BAO").PerformClick()
                Assert.True(CType(fa, Form).Visible)
+               Assert.Equal("ANALOG OUTPUT CHANNEL: 1", Ctl("LAOn", fa).Text)
                CType(Ctl("RBA2", fa), RadioButton).Checked = True
                CType(Ctl("CB1", fa), ComboBox).SelectedIndex = 4
                Ctl("TBKp", fa).Text = "3"
@@ -223,8 +236,17 @@ Public Class JoinTests
                Assert.Equal(3.0F, CType(GetF("AOP"), Single())(aoc))
                CType(Ctl("RBA4", fa), RadioButton).Checked = True
                Ctl("TBA", fa).Text = "150"
-               CType(GetType(WindowsApplication1.FAO).GetField("NewAOSPEvent", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(fa), [Delegate]).DynamicInvoke()
+               newsp.DynamicInvoke()
                Assert.Equal(100.0F, CType(GetF("AOSP"), Single())(aoc))
+               ' Manual 40 and SET, then PRESET with preset 25: output 1's O command on the next tick.
+               Btn("BAO").PerformClick() : CType(Ctl("RBA1", fa), RadioButton).Checked = True : Ctl("TBA", fa).Text = "40" : newsp.DynamicInvoke()
+               Btn("Babort", fa).PerformClick()
+               SetF("SC", "") : CallM("main", Nothing, Nothing) : Assert.Equal("O40", GetF("SC"))
+               CType(GetF("AOPre"), Single())(aoc) = 25 : Btn("BAO").PerformClick() : Btn("BPreTtl", fa).PerformClick()
+               Assert.Equal(25, CType(Ctl("TrkAna", fa), TrackBar).Value)
+               SetF("SC", "") : CallM("main", Nothing, Nothing) : Assert.Equal("O25", GetF("SC"))
+               Btn("BAO").PerformClick()
+               For Each n In {"AOMode", "AOCf", "AOP", "AOPre"} : Array.Clear(CType(GetF(n), Array), aoc, 1) : Next
            End Sub)
     End Sub
 
