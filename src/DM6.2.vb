@@ -34,7 +34,7 @@ Partial Public Class DM6
     Private WithEvents FBAT As Fbat
     Private WithEvents Frem As Frem
     Private WithEvents Fother As Fother
-    Private WithEvents Fauto As Fauto
+    Friend WithEvents Fauto As Fauto
     Private WithEvents Fol As FOL
     Private WithEvents FOBD As FOBD
     Private WithEvents F3d As F3D

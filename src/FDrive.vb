@@ -75,8 +75,8 @@ Public Class FDrive
 
     Private Sub BAT_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BAT.Click
         'displays auto throttle form
-        If Fauto.Visible Then
-            Fauto.Hide()
+        If DM6.Fauto.Visible Then
+            DM6.Fauto.Hide()
         Else
             RaiseEvent AutoDrvLoad()
         End If
