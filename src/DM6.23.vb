@@ -4,7 +4,8 @@ Partial Public Class DM6
 
     ''' <summary>
     ''' The start: sizes the arrays, fills the lookup tables, creates the sub-forms, ports, control
-    ''' arrays and pens, then loads defaults and the calibration file and starts the timer.
+    ''' arrays and pens, then loads defaults and the calibration file, opens the peripheral ports set
+    ''' to open at the start, and starts the timer.
     ''' </summary>
     Private Sub DM6_Start(sender As Object, e As EventArgs) Handles MyBase.Load
         Console.WriteLine("Starting... ")
@@ -135,6 +136,7 @@ Partial Public Class DM6
 
         defaults()
         loadcals()
+        autoopen()
         ' loadcals has drawn the gauge faces (scrnref runs GageTicks for each).
         For gi = 1 To 3 : AddHandler gage(gi).Paint, AddressOf GagePaint : Next
         For vi = 1 To 2 : AddHandler Vert(vi).Paint, AddressOf Vert_Paint : Next
@@ -145,6 +147,24 @@ Partial Public Class DM6
         Timer1.Interval = 200
         Timer1.Start()
         Console.WriteLine("Started.")
+    End Sub
+
+    ''' <summary>
+    ''' Opens each peripheral port whose "Auto Open at Program Startup" box is set, as its OPEN
+    ''' button does: the OBD port (4) through conobd with FOBD filled as Bobd_Click fills it, the
+    ''' others through PRFOpen. Port 6 has no button, so this is the only way it opens.
+    ''' </summary>
+    Private Sub autoopen()
+        For n As Integer = 1 To 10
+            If Not PRFAuto(n) Then Continue For
+            PRFd = n
+            If n = 4 Then
+                FOBD.TBPort.Text = PRFCom(4) : FOBD.TBinit.Text = PRFinit(4) : conobd()
+            Else
+                If Not PRFport(n).IsOpen Then PRFport(n).PortName = "COM" & Str(PRFCom(n)).Trim
+                PRFOpen()
+            End If
+        Next
     End Sub
 
 End Class

@@ -360,14 +360,14 @@ Partial Public Class DM6
                     bakName(i) = tempstr & Str(i).Trim() & ".CSV"
                 Next
                 Try
-                    If File.Exists(dirName & "\" & bakName(5)) Then
-                        My.Computer.FileSystem.DeleteFile(dirName & "\" & bakName(5))
+                    If File.Exists(Path.Combine(dirName, bakName(5))) Then
+                        My.Computer.FileSystem.DeleteFile(Path.Combine(dirName, bakName(5)))
                     End If
                     ' Rotation order matters: BAK5 is deleted first, then 4 becomes 5 down to 1
                     ' becomes 2, freeing BAK1 for the current log.
                     For i = 5 To 2 Step -1
-                        If File.Exists(dirName & "\" & bakName(i - 1)) Then
-                            My.Computer.FileSystem.RenameFile(dirName & "\" & bakName(i - 1), bakName(i))
+                        If File.Exists(Path.Combine(dirName, bakName(i - 1))) Then
+                            My.Computer.FileSystem.RenameFile(Path.Combine(dirName, bakName(i - 1)), bakName(i))
                         End If
                     Next
                     If File.Exists(savefile) Then

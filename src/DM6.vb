@@ -527,7 +527,7 @@ Partial Public Class DM6
     Dim PRFName() As String     ''names of perifs send in sweep send later when driving sp xl.
     Dim PRFinit() As String     ''''initialization code
     Dim PRFOn() As Boolean      ''''''matched PRF active''''''
-    Dim PRFAuto() As Boolean       ''receive automatically'''
+    Dim PRFAuto() As Boolean       ''open the port at program start (autoopen)'''
     Dim PRFCR() As Boolean      ''''newline(CR) termination required
     Dim PRFLF() As Boolean      '''newline (LM) termination required
     Dim PRFi As Integer         ''''''setup loop index

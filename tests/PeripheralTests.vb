@@ -8,19 +8,20 @@ Imports System.Threading
 ''' </summary>
 Public Class PeripheralTests
     Implements IDisposable
-    Private socat As Process
+    Private ReadOnly socat As New List(Of Process), streams As New List(Of FileStream)
     Private wr, rd As FileStream
     Private ReadOnly got As New Text.StringBuilder
 
     Private Sub Wire(n As Integer)
         Pump()
         For Each l In {"COM" & n, "COM" & n & ".dev"} : File.Delete(Path.Combine(RunDir, l)) : Next
-        socat = Process.Start(New ProcessStartInfo("socat", "pty,raw,echo=0,link=COM" & n & " pty,raw,echo=0,link=COM" & n & ".dev") With {.WorkingDirectory = RunDir, .UseShellExecute = False})
+        socat.Add(Process.Start(New ProcessStartInfo("socat", "pty,raw,echo=0,link=COM" & n & " pty,raw,echo=0,link=COM" & n & ".dev") With {.WorkingDirectory = RunDir, .UseShellExecute = False}))
         Dim dev = Path.Combine(RunDir, "COM" & n & ".dev")
         Dim sw = Stopwatch.StartNew()
         Do Until File.Exists(dev) OrElse sw.ElapsedMilliseconds > 5000 : Thread.Sleep(50) : Loop
         wr = New FileStream(dev, FileMode.Open, FileAccess.Write, FileShare.ReadWrite, 1)
         rd = New FileStream(dev, FileMode.Open, FileAccess.Read, FileShare.ReadWrite, 1)
+        streams.AddRange({wr, rd})
         Dim t As New Thread(Sub()
                                 Dim b(255) As Byte
                                 Try
@@ -34,9 +35,10 @@ Public Class PeripheralTests
                             End Sub) With {.IsBackground = True}
         t.Start()
     End Sub
-    Private Sub Send(s As String)
+    ''' <summary>Sends s from the device on w, else on the port wired last.</summary>
+    Private Sub Send(s As String, Optional w As FileStream = Nothing)
         Dim b = Text.Encoding.GetEncoding(28591).GetBytes(s)
-        wr.Write(b, 0, b.Length) : wr.Flush()
+        w = If(w, wr) : w.Write(b, 0, b.Length) : w.Flush()
     End Sub
     ''' <summary>What the program wrote to the device up to and including s (waits up to 10 s); it is then taken.</summary>
     Private Function Heard(s As String) As String
@@ -56,9 +58,8 @@ Public Class PeripheralTests
     End Function
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        If socat Is Nothing Then Return
-        socat.Kill() : socat.WaitForExit()
-        wr?.Close() : rd?.Close()
+        For Each p In socat : p.Kill() : p.WaitForExit() : Next
+        streams.ForEach(Sub(s) s.Close())
     End Sub
 
     Private Shared Function Raw(i As Integer) As Single
@@ -106,6 +107,41 @@ Public Class PeripheralTests
         Finally
             stopFeed = True : feed.Join()
             ClosePeripheral()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub PortsSetToOpenAtTheStartAreOpened()
+        ' The injection controller (port 6) and the OBD scanner (port 4) on pairs of their own, the
+        ' fuel scale (port 1) wired last, so Send feeds it. Ports 1, 4 and 6 are set as the
+        ' calibration file's PeriCom lines would set them, then the start's autoopen runs.
+        Wire(36) : Dim fic = wr : Wire(34) : Wire(31)
+        Dim prf = Function(name As String) CType(GetF(name), Array), tl = Function() CSng(prf("PRFTlast")(6))
+        Ui(Sub()
+               For Each p In {1, 4, 6}
+                   prf("PRFAuto")(p) = True : prf("PRFCom")(p) = 30 + p : prf("PRFrate")(p) = 1.0F
+               Next
+               prf("PRFinit")(6) = "AFR14.7" & vbCr
+           End Sub)
+        Try
+            CallM("autoopen")
+            Assert.Contains("ATSP0", Heard("ATE0"))
+            Assert.EndsWith("AFR14.7", Heard("AFR14.7"))
+            For Each w In {2500.0F, 2480.5F}
+                Send(w.ToString("0.0", Globalization.CultureInfo.InvariantCulture) & " g" & vbCr)
+                Assert.True(WaitFor(Function() Raw(41) = w), "weight " & Ui(Function() Raw(41)))
+            Next
+            ' PD6 reads port 6's line: its time stamp moves on and the line is taken from the port.
+            Dim t0 = Ui(tl)
+            Assert.True(WaitFor(Function() CType(GetF("time"), TimeSpan).TotalSeconds > t0))
+            Send("RPM 2000 PW 5.00 AFR 14.7 TPS 40" & vbCr, fic)
+            Assert.True(WaitFor(Function() tl() > t0 AndAlso CType(GetF("PRFport6"), SerialPort).BytesToRead = 0))
+        Finally
+            ' A second run closes the three ports again, as their OPEN/CLOSE buttons would.
+            CallM("autoopen")
+            Ui(Sub()
+                   For Each p In {1, 4, 6} : prf("PRFAuto")(p) = False : Next
+               End Sub)
         End Try
     End Sub
 
