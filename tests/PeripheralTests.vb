@@ -121,7 +121,7 @@ Public Class PeripheralTests
                For Each p In {1, 4, 6}
                    prf("PRFAuto")(p) = True : prf("PRFCom")(p) = 30 + p : prf("PRFrate")(p) = 1.0F
                Next
-               prf("PRFinit")(6) = "AFR14.7" & vbCr
+               prf("PRFinit")(6) = "AFR14.7"
            End Sub)
         Try
             CallM("autoopen")
@@ -141,6 +141,7 @@ Public Class PeripheralTests
             CallM("autoopen")
             Ui(Sub()
                    For Each p In {1, 4, 6} : prf("PRFAuto")(p) = False : Next
+                   prf("PRFinit")(6) = ""
                End Sub)
         End Try
     End Sub
