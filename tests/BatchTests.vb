@@ -30,7 +30,7 @@ Public Class BatchTests
         If script IsNot Nothing Then IO.File.WriteAllText(Path.Combine(RunDir, file), script)
         Ui(Sub()
                SetF("BATFile", file)
-               If Not Ctl("FBAT").Visible Then CType(Ctl("BBat"), Button).PerformClick()
+               If Not Ctl("FBAT").Visible Then Btn("BBat").PerformClick()
                CallM("BatFileLoad")
                AddHandler CType(GetF("Timer1"), Windows.Forms.Timer).Tick, AddressOf AfterTick
                CType(Ctl("BStart", GetF("FBAT")), Button).PerformClick()
@@ -58,7 +58,7 @@ Public Class BatchTests
                Assert.Equal("Press CONTINUE ", Ctl("TBDialog", fbat).Text)
                Assert.Contains(" V1 is  7 ", CStr(GetF("ANNs")))
                Assert.Equal(50, Val(Ctl("TBLOAD").Text))
-               CType(Ctl("Buser", fbat), Button).PerformClick()
+               Btn("Buser", fbat).PerformClick()
            End Sub)
         WaitEnd()
         Ui(Sub()

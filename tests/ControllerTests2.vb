@@ -5,7 +5,7 @@ Public Class ControllerTests2
     Inherits ControllerLink
 
     Private Sub Click(name As String)
-        Ui(Sub() CType(GetF(name), Button).PerformClick())
+        Ui(Sub() Btn(name).PerformClick())
     End Sub
     Private Sub Road(v() As Object)
         Ui(Sub()

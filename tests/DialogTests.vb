@@ -11,7 +11,7 @@ Public Class ComDialogTests
         Ui(Sub()
                Assert.True(fc.Visible)
                Ctl("TBPort", fc).Text = "3" : CType(Ctl("CBBR", fc), ComboBox).SelectedIndex = 5 : Ctl("TBProt", fc).Text = "1"
-               CType(Ctl("Bsave", fc), Button).PerformClick()
+               Btn("Bsave", fc).PerformClick()
                Assert.False(fc.Visible)
                Assert.Equal(3, GetF("ComP")) : Assert.Equal(19200, GetF("ComBR")) : Assert.Equal(1, GetF("Prot"))
            End Sub)
@@ -34,8 +34,8 @@ Public Class DialogTests
     Public Sub NoteTypedInItsBoxLandsInTheNextLogRowOnly()
         Harness.Start()
         Dim logf = Path.Combine(RunDir, "C:\Focus\DM6Log.CSV"), ano = Ui(Function() GetF("ANOs"))
-        Ui(Sub() CType(Ctl("ButLog"), Button).PerformClick())
-        Form.BeginInvoke(New Action(Sub() CType(Ctl("BC10"), Button).PerformClick()))
+        Ui(Sub() Btn("ButLog").PerformClick())
+        Form.BeginInvoke(New Action(Sub() Btn("BC10").PerformClick()))
         Assert.True(WaitFor(Function() Application.OpenForms.Cast(Of Form).Any(Function(f) f.Modal AndAlso f IsNot Form)))
         Ui(Sub()
                Dim box = Application.OpenForms.Cast(Of Form).First(Function(f) f.Modal AndAlso f IsNot Form)
@@ -59,23 +59,23 @@ Public Class DialogTests
         Dim old = Ui(Function() names.Select(Function(n) GetF(n)).ToArray()), aosp = Ui(Function() CType(GetF("AOSP"), Single())(1))
         Dim fd = Ui(Function() CType(GetF("Fdrive"), Form)), fa = Ui(Function() CType(GetF("Fauto"), Form))
         Ui(Sub()
-               SetF("DrvFile", drv) : CType(Ctl("BDRV"), Button).PerformClick()
-               CType(Ctl("BAT", fd), Button).PerformClick()
+               SetF("DrvFile", drv) : Btn("BDRV").PerformClick()
+               Btn("BAT", fd).PerformClick()
                Assert.True(fa.Visible)
                ' A second press hides it.
-               CType(Ctl("BAT", fd), Button).PerformClick() : Assert.False(fa.Visible) : CType(Ctl("BAT", fd), Button).PerformClick()
+               Btn("BAT", fd).PerformClick() : Assert.False(fa.Visible) : Btn("BAT", fd).PerformClick()
                For Each t In {"TBKP", "TBKI", "TBKPL", "TBTO"} : Ctl(t, fa).Text = "0" : Next
                Ctl("TBTV", fa).Text = "25" : Ctl("TBTT", fa).Text = "20" : Ctl("TBVF", fa).Text = "2"
-               CType(Ctl("BSav", fa), Button).PerformClick()
+               Btn("BSav", fa).PerformClick()
                Assert.False(fa.Visible)
                Assert.Equal(25.0F, GetF("ATTargV")) : Assert.Equal(0.5F, GetF("ATVelFact"))
                CType(Ctl("CBAT", fd), CheckBox).Checked = True
-               CType(Ctl("BStart", fd), Button).PerformClick()
+               Btn("BStart", fd).PerformClick()
            End Sub)
         ' 20 % at 25 km/h, plus 0.5 % for each km/h the schedule's 40 is above it.
         Assert.True(WaitFor(Function() GetF("ATlastSend") = 27.5F))
         Ui(Sub()
-               CType(Ctl("CBAT", fd), CheckBox).Checked = False : CType(Ctl("BDRV"), Button).PerformClick()
+               CType(Ctl("CBAT", fd), CheckBox).Checked = False : Btn("BDRV").PerformClick()
                For i = 0 To names.Length - 1 : SetF(names(i), old(i)) : Next
                CType(GetF("AOSP"), Single())(1) = aosp
            End Sub)

@@ -39,7 +39,7 @@ Public Class Graph3DTests
     <Fact>
     Public Sub StartBuildsTheGridFromTheLiveChannels()
         Ui(Sub()
-               CType(Ctl("B3D"), Button).PerformClick()
+               Btn("B3D").PerformClick()
                Assert.True(F3d().Visible)
                CType(Ctl("LBx", F3d()), ListBox).SelectedIndex = 8
                CType(Ctl("LBy", F3d()), ListBox).SelectedIndex = 9
@@ -79,7 +79,7 @@ Public Class Graph3DTests
                    CType(Ctl("LBz", F3d()), ListBox).SelectedIndex = 4
                End Sub)
             Click("BClr")
-            Ui(Sub() CType(Ctl("B3D"), Button).PerformClick())
+            Ui(Sub() Btn("B3D").PerformClick())
         End Try
         Assert.False(Ui(Function() F3d().Visible))
         Assert.Empty(Errors)
@@ -92,7 +92,7 @@ Public Class Graph3DTests
     <Fact>
     Public Sub SaveWritesTheGridToFile3d()
         Dim f = Path.Combine(RunDir, "grid3d.csv")
-        Ui(Sub() CType(Ctl("B3D"), Button).PerformClick())
+        Ui(Sub() Btn("B3D").PerformClick())
         Click("BStart") : Click("BStart")
         Ui(Sub()
                CType(GetF("g"), Single(,))(2, 10) = 4.25F
@@ -108,7 +108,7 @@ Public Class Graph3DTests
             Assert.Equal({"50", "0", "0", "4.25"}, r.Take(4).ToArray())
         Finally
             Click("BClr")
-            Ui(Sub() CType(Ctl("B3D"), Button).PerformClick())
+            Ui(Sub() Btn("B3D").PerformClick())
         End Try
     End Sub
 

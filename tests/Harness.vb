@@ -100,7 +100,7 @@ Public Module Harness
         Dim texts As New List(Of String), done As New ManualResetEventSlim(False)
         Form.BeginInvoke(New Action(Sub()
                                         Try
-                                            CType(GetF(name, frm), Button).PerformClick()
+                                            Btn(name, frm).PerformClick()
                                         Finally
                                             done.Set()
                                         End Try

@@ -73,10 +73,10 @@ Public Class PeripheralTests
     Private Sub OpenPeripheral(button As String, n As Integer, prot As Integer)
         Wire(n)
         Ui(Sub()
-               CType(Ctl(button), Button).PerformClick()
+               Btn(button).PerformClick()
                Fusb("TBPort").Text = n.ToString : Fusb("TBProt").Text = prot.ToString : Fusb("TBPR").Text = "1"
                CType(Fusb("Bsave"), Button).PerformClick()
-               CType(Ctl(button), Button).PerformClick()
+               Btn(button).PerformClick()
                CType(Fusb("B10"), Button).PerformClick()
            End Sub)
         Assert.True(Ui(Function() Fusb("LSTAT").Text = "OPEN"))
@@ -223,13 +223,13 @@ Public Class PeripheralTests
     Public Sub ObdValuesLandInChannelsAndTroubleCodesAreRead()
         Wire(24)
         Ui(Sub()
-               CType(Ctl("Bobd"), Button).PerformClick()
+               Btn("Bobd").PerformClick()
                Fobd("TBPort").Text = "24" : Fobd("TBPing").Text = "0.3"
                CType(Fobd("CB1"), ComboBox).SelectedIndex = 5 ' RPM, PID 0C
                CType(Fobd("CB2"), ComboBox).SelectedIndex = 6 ' Speed, 0D
                CType(Fobd("CB3"), ComboBox).SelectedIndex = 2 ' Coolant T, 05
                CType(Fobd("Bsave"), Button).PerformClick()
-               CType(Ctl("Bobd"), Button).PerformClick()
+               Btn("Bobd").PerformClick()
            End Sub)
         Dim obd As Form = CType(GetF("FOBD"), Form)
         Try
@@ -240,12 +240,12 @@ Public Class PeripheralTests
             Assert.True(WaitFor(Function() Raw(49) = 1726 AndAlso Raw(50) = 50 AndAlso Raw(51) = 83), "first " & Ui(Function() Raw(49) & " " & Fobd("TBIn").Text))
             Assert.True(WaitFor(Function() Fobd("TextBox1").Text = "1726"))
             ' Closing the window with its button keeps the channels on.
-            Ui(Sub() CType(Ctl("Bobd"), Button).PerformClick())
+            Ui(Sub() Btn("Bobd").PerformClick())
             Heard("010C0D05" & vbCr)
             Send("41 0C 0F A0 0D 14 05 50 " & vbCr & vbCr & ">")
             Assert.True(WaitFor(Function() Raw(49) = 1000 AndAlso Raw(50) = 20 AndAlso Raw(51) = 40), "after closing " & Ui(Function() Raw(49)))
             ' Trouble codes: the check answers with a message box, read and closed here as the user would.
-            Ui(Sub() CType(Ctl("Bobd"), Button).PerformClick())
+            Ui(Sub() Btn("Bobd").PerformClick())
             Form.BeginInvoke(ClickObd("Bcheck"))
             Heard("0101" & vbCr)
             Send("41 01 83 07 E5 00 " & vbCr & vbCr & ">")
@@ -273,13 +273,13 @@ Public Class PeripheralTests
         OpenPeripheral("BDIGX", 25, 0)
         Dim fdio As Form = CType(GetF("FDIO"), Form)
         Try
-            Ui(Sub() CType(Ctl("BDIO"), Button).PerformClick())
+            Ui(Sub() Btn("BDIO").PerformClick())
             Send("5 1 0 0 0 0 0 0 0 0 0" & vbCr)
             Assert.True(WaitFor(Function() Ctl("BDI1", fdio).BackColor = Color.LightGreen AndAlso Ctl("BDI3", fdio).BackColor = Color.LightGreen AndAlso
                                     Ctl("BDO1", fdio).BackColor = Color.LightGreen))
             Ui(Sub()
                    Assert.NotEqual(Color.LightGreen, Ctl("BDI2", fdio).BackColor)
-                   CType(Ctl("BDO2", fdio), Button).PerformClick()
+                   Btn("BDO2", fdio).PerformClick()
                End Sub)
             Assert.Equal("3" & vbCr, Heard(vbCr))
         Finally
@@ -294,7 +294,7 @@ Public Class PeripheralTests
         Dim fcan As Form = CType(GetF("Fcan"), Form)
         Dim c = Function(n As String) Ctl(n, fcan)
         Dim setup = Sub(rev As Boolean)
-                        If Not fcan.Visible Then CType(Ctl("Bcan"), Button).PerformClick()
+                        If Not fcan.Visible Then Btn("Bcan").PerformClick()
                         CType(c("CBCH"), ComboBox).SelectedIndex = 1 ' CAN channel 2
                         c("TBP").Text = "27" : c("TBB").Text = "115200" : c("TBadd").Text = "18FEF100" : c("TBStrt").Text = "S6[13]O"
                         CType(c("CBD1"), ComboBox).SelectedIndex = 1 : c("TBBO1").Text = "3" : c("TBIO1").Text = "0" : c("TBBits1").Text = "16"
@@ -304,7 +304,7 @@ Public Class PeripheralTests
         Try
             Ui(Sub()
                    setup(False)
-                   CType(Ctl("Bcan"), Button).PerformClick()
+                   Btn("Bcan").PerformClick()
                    CType(c("BOC"), Button).PerformClick()
                End Sub)
             Assert.Equal("S6" & vbCr & "O" & vbCr, Heard("O" & vbCr))
@@ -314,14 +314,14 @@ Public Class PeripheralTests
             Send("T18FEF1008AABB5678CCDDEEFF" & vbCr)
             Assert.True(WaitFor(Function() Raw(57) = &H7856))
             Ui(Sub()
-                   If Not fcan.Visible Then CType(Ctl("Bcan"), Button).PerformClick()
+                   If Not fcan.Visible Then Btn("Bcan").PerformClick()
                    c("TBCmdi").Text = "1122"
                    CType(c("Button1"), Button).PerformClick()
                End Sub)
             Assert.Equal("T18FEF10021122" & vbCr, Heard(vbCr))
         Finally
             Ui(Sub()
-                   If Not fcan.Visible Then CType(Ctl("Bcan"), Button).PerformClick()
+                   If Not fcan.Visible Then Btn("Bcan").PerformClick()
                    If c("BOC").Text = "CLOSE" Then CType(c("BOC"), Button).PerformClick()
                    fcan.Hide()
                End Sub)

@@ -9,7 +9,7 @@ Public Class ScreenPrintVersionTests
 
     ''' <summary>Clicks a button whose handler opens a modal dialog, then runs answer on the dialog's form.</summary>
     Private Sub ClickAndAnswer(button As String, answer As Action(Of Form))
-        Form.BeginInvoke(New Action(Sub() CType(Ctl(button), Button).PerformClick()))
+        Form.BeginInvoke(New Action(Sub() Btn(button).PerformClick()))
         Dim dlg As Form = Nothing
         Assert.True(WaitFor(Function()
                                 dlg = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Modal AndAlso f IsNot Form)
