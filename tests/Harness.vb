@@ -22,24 +22,32 @@ Public Module Harness
         Return d
     End Function
 
+    Private startError As Exception
     Public Sub Start()
+        If startError IsNot Nothing Then Throw New InvalidOperationException("DM6 did not start", startError)
         If Form IsNot Nothing Then Return
         RunDir = Path.Combine(Path.GetTempPath(), "dm6run" & Process.GetCurrentProcess().Id)
         Directory.CreateDirectory(RunDir)
         File.Copy(Path.Combine(Src(), "src", "data", "DM6Cal.CSV"), Path.Combine(RunDir, "C:\Focus\DM6Cal.CSV"), True)
         File.Copy(Path.Combine(Src(), "src", "data", "DM6.hlp"), Path.Combine(RunDir, "C:\Focus\DM6.hlp"), True)
         Environment.CurrentDirectory = RunDir
+        ' The test host swallows an exception that ends a thread, so the start's own is kept and rethrown.
         Dim t As New Thread(Sub()
-                                Application.SetUnhandledExceptionMode(UnhandledExceptionMode.CatchException)
-                                AddHandler Application.ThreadException, Sub(s, e) Errors.Add(e.Exception)
-                                Form = Global.WindowsApplication1.My.MyProject.Forms.DM6
-                                AddHandler Form.Shown, Sub() ready.Set()
-                                Application.Run(Form)
+                                Try
+                                    Application.SetUnhandledExceptionMode(UnhandledExceptionMode.CatchException)
+                                    AddHandler Application.ThreadException, Sub(s, e) Errors.Add(e.Exception)
+                                    Form = Global.WindowsApplication1.My.MyProject.Forms.DM6
+                                    AddHandler Form.Shown, Sub() ready.Set()
+                                    Application.Run(Form)
+                                Catch ex As Exception
+                                    startError = ex : ready.Set()
+                                End Try
                             End Sub)
         t.IsBackground = True
         t.SetApartmentState(ApartmentState.STA)
         t.Start()
-        If Not ready.Wait(180000) Then Throw New TimeoutException("DM6 did not start")
+        If Not ready.Wait(180000) Then startError = New TimeoutException("DM6 did not start")
+        If startError IsNot Nothing Then Throw New InvalidOperationException("DM6 did not start", startError)
         ' Lets the start settle (first paints and timer ticks) before a test drives the program.
         WaitFor(Function() Val(Ctl("T1").Text) > 1, 30000)
     End Sub

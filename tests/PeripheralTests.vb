@@ -127,15 +127,22 @@ Public Class PeripheralTests
             CallM("autoopen")
             Assert.Contains("ATSP0", Heard("ATE0"))
             Assert.EndsWith("AFR14.7", Heard("AFR14.7"))
+            ' The devices send on, as they do: a port not yet heard from counts as hung, and main
+            ' flushes what waits on it until its handler has run once.
+            Dim sendUntil = Function(line As String, w As FileStream, cond As Func(Of Boolean))
+                                For i = 1 To 20
+                                    Send(line, w)
+                                    If WaitFor(cond, 500) Then Return True
+                                Next
+                                Return False
+                            End Function
             For Each w In {2500.0F, 2480.5F}
-                Send(w.ToString("0.0", Globalization.CultureInfo.InvariantCulture) & " g" & vbCr)
-                Assert.True(WaitFor(Function() Raw(41) = w), "weight " & Ui(Function() Raw(41)))
+                Assert.True(sendUntil(w.ToString("0.0", Globalization.CultureInfo.InvariantCulture) & " g" & vbCr, wr, Function() Raw(41) = w), "weight " & Ui(Function() Raw(41)))
             Next
             ' PD6 reads port 6's line: its time stamp moves on and the line is taken from the port.
             Dim t0 = Ui(tl)
             Assert.True(WaitFor(Function() CType(GetF("time"), TimeSpan).TotalSeconds > t0))
-            Send("RPM 2000 PW 5.00 AFR 14.7 TPS 40" & vbCr, fic)
-            Assert.True(WaitFor(Function() tl() > t0 AndAlso CType(GetF("PRFport6"), SerialPort).BytesToRead = 0))
+            Assert.True(sendUntil("RPM 2000 PW 5.00 AFR 14.7 TPS 40" & vbCr, fic, Function() tl() > t0 AndAlso CType(GetF("PRFport6"), SerialPort).BytesToRead = 0))
         Finally
             ' A second run closes the three ports again, as their OPEN/CLOSE buttons would.
             CallM("autoopen")
