@@ -35,13 +35,10 @@ Public Class DialogTests
         Harness.Start()
         Dim logf = Path.Combine(RunDir, "C:\Focus\DM6Log.CSV"), ano = Ui(Function() GetF("ANOs"))
         Ui(Sub() Btn("ButLog").PerformClick())
-        Form.BeginInvoke(New Action(Sub() Btn("BC10").PerformClick()))
-        Assert.True(WaitFor(Function() Application.OpenForms.Cast(Of Form).Any(Function(f) f.Modal AndAlso f IsNot Form)))
-        Ui(Sub()
-               Dim box = Application.OpenForms.Cast(Of Form).First(Function(f) f.Modal AndAlso f IsNot Form)
-               box.Controls.OfType(Of TextBox).Single().Text = "cold start"
-               box.AcceptButton.PerformClick()
-           End Sub)
+        ClickAndAnswer("BC10", Sub(box)
+                                   box.Controls.OfType(Of TextBox).Single().Text = "cold start"
+                                   box.AcceptButton.PerformClick()
+                               End Sub)
         Dim rows = Function() File.ReadAllLines(logf).SkipWhile(Function(l) Not l.EndsWith("""cold start""")).ToList()
         Assert.True(WaitFor(Function() File.Exists(logf) AndAlso rows().Count >= 3, 20000))
         Ui(Sub()

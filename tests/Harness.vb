@@ -124,6 +124,18 @@ Public Module Harness
         Return texts
     End Function
 
+    ''' <summary>Clicks a button whose handler opens a modal dialog, then runs answer on the dialog's form.</summary>
+    Public Sub ClickAndAnswer(button As String, answer As Action(Of Form))
+        Form.BeginInvoke(New Action(Sub() Btn(button).PerformClick()))
+        Dim dlg As Form = Nothing
+        Assert.True(WaitFor(Function()
+                                dlg = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Modal AndAlso f IsNot Form)
+                                Return dlg IsNot Nothing
+                            End Function))
+        Ui(Sub() answer(dlg))
+        Assert.True(WaitFor(Function() Not dlg.Visible))
+    End Sub
+
     ''' <summary>The message of a message box (Mono keeps it in msgbox_text), else the form's title.</summary>
     Public Function BoxText(box As Form) As String
         Dim fi = box.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)

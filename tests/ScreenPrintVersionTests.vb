@@ -7,18 +7,6 @@ Imports System.Threading
 ''' </summary>
 Public Class ScreenPrintVersionTests
 
-    ''' <summary>Clicks a button whose handler opens a modal dialog, then runs answer on the dialog's form.</summary>
-    Private Sub ClickAndAnswer(button As String, answer As Action(Of Form))
-        Form.BeginInvoke(New Action(Sub() Btn(button).PerformClick()))
-        Dim dlg As Form = Nothing
-        Assert.True(WaitFor(Function()
-                                dlg = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Modal AndAlso f IsNot Form)
-                                Return dlg IsNot Nothing
-                            End Function))
-        Ui(Sub() answer(dlg))
-        Assert.True(WaitFor(Function() Not dlg.Visible))
-    End Sub
-
     Private Function Find(Of T As Control)(parent As Control) As IEnumerable(Of T)
         Return parent.Controls.Cast(Of Control).SelectMany(Function(c) If(TypeOf c Is T, {c}, {}).Concat(Find(Of T)(c))).Cast(Of T)()
     End Function
