@@ -51,9 +51,11 @@ Partial Public Class DM6
                         PM2.Y = PBC.Y - 0.85 * gy * Math.Sin(Math.PI * i / 60 - Math.PI / 3)
                         myGraph.DrawLine(MEDpen, PM1, PM2)
                     Next i
-                    ' The 100.1 bound lets rounding in the accumulated step still reach the final
-                    ' label at 100.
-                    For i As Double = 0 To 100.1 Step 100 / Amaj(Gch(gi))
+                    ' Each label's position comes from its own index, so rounding cannot add up
+                    ' and the last label sits at exactly 100.
+                    Using lblFont As New Drawing.Font("Arial", 40, FontStyle.Bold), lblBrush As New SolidBrush(Color.Black)
+                    For k As Int32 = 0 To Amaj(Gch(gi))
+                        Dim i As Double = If(k = 0, 0, k * 100 / Amaj(Gch(gi)))
                         ' The end labels are raised by 7% of gy.
                         If i = 0 Or i = 100 Then st = gy * 0.07 Else st = 0
                         PM1.X = PBC.X - 0.87 * gx * Math.Cos(Math.PI * i / 60 - Math.PI / 3)
@@ -63,11 +65,12 @@ Partial Public Class DM6
                         myGraph.DrawLine(FATpen, PM1, PM2)
                         ' The label value is Amn + i% of the range. With Amn = 0 and Amx = 8000, i
                         ' = 25 gives 2000.
-                        lt = myGraph.MeasureString((Amn(Gch(gi)) + i * (Amx(Gch(gi)) - Amn(Gch(gi))) / 100).ToString(f(Adig(Gch(gi)))), New Drawing.Font("Arial", 40, FontStyle.Bold)).Width
+                        lt = myGraph.MeasureString((Amn(Gch(gi)) + i * (Amx(Gch(gi)) - Amn(Gch(gi))) / 100).ToString(f(Adig(Gch(gi)))), lblFont).Width
                         PM1.X = PBC.X - 0.78 * gx * Math.Cos(Math.PI * i / 60 - Math.PI / 3) - 0.05 * gx - lt * 0.92 * 0.28
                         PM1.Y = PBC.Y - 0.75 * gy * Math.Sin(Math.PI * i / 60 - Math.PI / 3) - st
-                        myGraph.DrawString(Amn(Gch(gi)) + i * (Amx(Gch(gi)) - Amn(Gch(gi))) / 100, New Drawing.Font("Arial", 40, FontStyle.Bold), New SolidBrush(Color.Black), PM1)
-                    Next i
+                        myGraph.DrawString((Amn(Gch(gi)) + i * (Amx(Gch(gi)) - Amn(Gch(gi))) / 100).ToString(f(Adig(Gch(gi)))), lblFont, lblBrush, PM1)
+                    Next k
+                    End Using
                 End Using
                 ' end: php
             Case 2
@@ -86,7 +89,8 @@ Partial Public Class DM6
                         PM2.Y = PBC.Y - 0.72 * gy * Math.Sin(Math.PI * i / 100)
                         myGraph.DrawLine(FINPen, PM1, PM2)
                     Next i
-                    For i As Single = 0 To 100 Step 100 / Amaj(Gch(gi))
+                    For k As Int32 = 0 To Amaj(Gch(gi))
+                        Dim i As Single = If(k = 0, 0, k * 100 / Amaj(Gch(gi)))
                         If i = 0 Or i = 100 Then st = gy * 0.07 Else st = 0
                         PM1.X = PBC.X - 0.85 * gx * Math.Cos(Math.PI * i / 100)
                         PM1.Y = PBC.Y - 0.62 * gy * Math.Sin(Math.PI * i / 100)
@@ -97,7 +101,7 @@ Partial Public Class DM6
                         PM1.X = PBC.X - 0.78 * gx * Math.Cos(Math.PI * i / 100) - 0.06 * gx - lt * 0.92 * 0.28
                         PM1.Y = PBC.Y - 0.63 * gy * Math.Sin(Math.PI * i / 100) - st
                         myGraph.DrawString((Amn(Gch(gi)) + i * (Amx(Gch(gi)) - Amn(Gch(gi))) / 100).ToString(f(Adig(Gch(gi)))), New Drawing.Font("Arial", 20, FontStyle.Bold), New SolidBrush(Color.Black), PM1)
-                    Next i
+                    Next k
                 End Using
             Case 3
                 ' Belt Slack
@@ -117,7 +121,8 @@ Partial Public Class DM6
                         PM2.Y = PBC.Y - 0.7 * gy * Math.Sin(Math.PI * (i / 200 + 0.25))
                         myGraph.DrawLine(FINPen, PM1, PM2)
                     Next i
-                    For i As Single = 0 To 100 Step 100 / Amaj(Gch(gi))
+                    For k As Int32 = 0 To Amaj(Gch(gi))
+                        Dim i As Single = If(k = 0, 0, k * 100 / Amaj(Gch(gi)))
                         PM1.X = PBC.X - ss * 0.9 * gx * Math.Cos(Math.PI * (i / 200 + 0.25))
                         PM1.Y = PBC.Y - 0.55 * gy * Math.Sin(Math.PI * (i / 200 + 0.25))
                         PM2.X = PBC.X - ss * 0.95 * gx * Math.Cos(Math.PI * (i / 200 + 0.25))
@@ -127,7 +132,7 @@ Partial Public Class DM6
                         PM1.X = PBC.X - 0.57 * gx * Math.Cos(Math.PI * (i / 200 + 0.25)) - lt * 0.3 - 20
                         PM1.Y = PBC.Y - 0.6 * gy * Math.Sin(Math.PI * (i / 200 + 0.25)) + 5
                         myGraph.DrawString((Amn(Gch(gi)) + i * (Amx(Gch(gi)) - Amn(Gch(gi))) / 100).ToString(f(Adig(Gch(gi)))), New Drawing.Font("Arial", 28, FontStyle.Bold), New SolidBrush(Color.Black), PM1)
-                    Next i
+                    Next k
                 End Using
         End Select
 
@@ -225,15 +230,15 @@ Partial Public Class DM6
                 If AFc1 < 3 Then AFc1 += 1 : X1 += speed1 : Y1 -= Acel1 * inert1 : AFD1 += raw(3) * Afkt(3) + Aof(3)
             End If
             ' check for AF end conditions
+            Dim n3 As Int32 = AFc3
             If A(2) = 0 Then
                 AFc3 = 3
             End If
 
             If AFc3 = 3 Then
                 FACon = False
-                ' Every sum is divided by 3 whatever its count. The averages are exact only when
-                ' each band received three samples.
-                X1 = X1 / 3 : X2 = X2 / 3 : X3 = X3 / 3 : Y1 = Y1 / 3 : Y2 = Y2 / 3 : Y3 = Y3 / 3 : AFD1 = AFD1 / 3 : AFD3 = AFD3 / 3
+                ' Every sum is divided by the number of samples its band received.
+                X1 = X1 / Math.Max(AFc1, 1) : X2 = X2 / Math.Max(AFc2, 1) : X3 = X3 / Math.Max(n3, 1) : Y1 = Y1 / Math.Max(AFc1, 1) : Y2 = Y2 / Math.Max(AFc2, 1) : Y3 = Y3 / Math.Max(n3, 1) : AFD1 = AFD1 / Math.Max(AFc1, 1) : AFD3 = AFD3 / Math.Max(n3, 1)
                 Console.WriteLine("RPMs: " & Str(X1) & " " & Str(X2) & " " & Str(X3))
                 Console.WriteLine("Torques " & Str(Y1) & " " & Str(Y2) & " " & Str(Y3))
                 ' The three averaged points are fitted exactly by Y = Fo1 + FF1*X + FQ1*X^2. The X
@@ -248,14 +253,14 @@ Partial Public Class DM6
                 ' dyno's own contribution.
                 Dim Slope1 As Single = (AFD1 - AFD3) / (X1 - X3)
                 FF1 = FF1 - Slope1
-                Fo1 = (Fo1 - (Y3 - (Slope1 * X3)))
+                Fo1 = (Fo1 - (AFD3 - (Slope1 * X3)))
                 Console.WriteLine("Dyno Frict1: " & AFD3.ToString("N3") & "   Dyno Frict3: " & AFD1.ToString("N3"))
                 ' A negative quadratic term is dropped. A straight line through the high and low
                 ' points replaces the curve.
                 If FQ1 < 0 Then ' try linear
                     FQ1 = 0
-                    FF1 = (Y1 - Y3) / (X1 - X3)
-                    Fo1 = Y3 - X3 * FF1
+                    FF1 = (Y1 - Y3) / (X1 - X3) - Slope1
+                    Fo1 = (Y3 - AFD3) - X3 * FF1
                 End If
                 ' The offset keeps 3 decimals, the factor 9 and the quadratic 10.
                 Fo1 = Math.Truncate(Fo1 * 1000) / 1000
