@@ -68,16 +68,14 @@ Partial Public Class DM6
                             ' keys.
                             If Mid(curline, 1, 3) = "end" Or Mid(curline, 1, 3) = "END" Or Mid(curline, 1, 3) = "End" Then curline = "END"
                         End If
-                        If curline <> "END" Then
+                        If curline <> "END" AndAlso InStr(curline, ",") > 0 Then
                             ' Everything after the first comma is the value, commas included, so
                             ' multi-field keys keep their whole list. Example: in "rpmmax1,8000"
                             ' the comma is at 8, so x is "8000". The length argument is longer
                             ' than needed, and Mid stops at the end of the string.
                             x = Mid(curline, InStr(curline, ",") + 1, Len(curline) - 1)
-                            ' A line with no comma, including a blank line, makes InStr return 0,
-                            ' so the length here becomes -1. That throws and sends the whole load
-                            ' to the error handler below, and values read before that line stay
-                            ' set.
+                            ' A line with no comma, including a blank line, is skipped by the
+                            ' test above, so InStr here never returns 0.
                             curline = Mid(curline, 1, InStr(curline, ",") - 1)
                             ' Only the key is lowercased, so keys match in any case while values
                             ' keep their case.
@@ -533,11 +531,10 @@ Partial Public Class DM6
                                 Case "obdchon"
                                     dum = x.Split(",")
                                     For ob = 1 To 14
-                                        ' Any field containing a capital T sets the flag, but
-                                        ' nothing here clears it. A flag that was True stays True
-                                        ' even when this file has False. The same holds for the T
-                                        ' tests under paragraf and channel.
-                                        If InStr(dum(ob - 1), "T") <> 0 Then OBDCHon(ob) = True
+                                        ' Any field containing a capital T sets the flag, and any
+                                        ' other field clears it. The same holds for the T tests
+                                        ' under paragraf and channel.
+                                        OBDCHon(ob) = (InStr(dum(ob - 1), "T") <> 0)
                                     Next
                                 Case "paragraf"
                                     PaGr = PaGr + 1
@@ -559,16 +556,16 @@ Partial Public Class DM6
                                     GRMx(PaGr, 3) = Val(dum(12))
                                     GRMx(PaGr, 4) = Val(dum(13))
                                     GRMx(PaGr, 5) = Val(dum(14))
-                                    If InStr(dum(15), "T") <> 0 Then GrAuto(PaGr, 1) = True
-                                    If InStr(dum(16), "T") <> 0 Then GrAuto(PaGr, 2) = True
-                                    If InStr(dum(17), "T") <> 0 Then GrAuto(PaGr, 3) = True
-                                    If InStr(dum(18), "T") <> 0 Then GrAuto(PaGr, 4) = True
-                                    If InStr(dum(19), "T") <> 0 Then GrAuto(PaGr, 5) = True
-                                    If InStr(dum(20), "T") <> 0 Then GRPt(PaGr, 2) = True
-                                    If InStr(dum(21), "T") <> 0 Then GRPt(PaGr, 3) = True
-                                    If InStr(dum(22), "T") <> 0 Then GRPt(PaGr, 4) = True
-                                    If InStr(dum(23), "T") <> 0 Then GRPt(PaGr, 5) = True
-                                    If InStr(dum(24), "T") <> 0 Then GrGrid(PaGr) = True
+                                    GrAuto(PaGr, 1) = (InStr(dum(15), "T") <> 0)
+                                    GrAuto(PaGr, 2) = (InStr(dum(16), "T") <> 0)
+                                    GrAuto(PaGr, 3) = (InStr(dum(17), "T") <> 0)
+                                    GrAuto(PaGr, 4) = (InStr(dum(18), "T") <> 0)
+                                    GrAuto(PaGr, 5) = (InStr(dum(19), "T") <> 0)
+                                    GRPt(PaGr, 2) = (InStr(dum(20), "T") <> 0)
+                                    GRPt(PaGr, 3) = (InStr(dum(21), "T") <> 0)
+                                    GRPt(PaGr, 4) = (InStr(dum(22), "T") <> 0)
+                                    GRPt(PaGr, 5) = (InStr(dum(23), "T") <> 0)
+                                    GrGrid(PaGr) = (InStr(dum(24), "T") <> 0)
                                     PUP(PaGr) = Val(dum(25))
                                 Case "channel"
                                     chan = chan + 1
@@ -596,9 +593,9 @@ Partial Public Class DM6
                                     Aflt(chan) = Val(dum(11))
                                     Adig(chan) = Val(dum(12))
                                     Acol(chan) = Val(dum(13))
-                                    If InStr(dum(14), "T") <> 0 Then Alo(chan) = True
-                                    If InStr(dum(15), "T") <> 0 Then Ahi(chan) = True
-                                    If InStr(dum(16), "T") <> 0 Then Alog(chan) = True
+                                    Alo(chan) = (InStr(dum(14), "T") <> 0)
+                                    Ahi(chan) = (InStr(dum(15), "T") <> 0)
+                                    Alog(chan) = (InStr(dum(16), "T") <> 0)
                             End Select
                         End If
                     Loop Until curline = "END"

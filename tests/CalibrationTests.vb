@@ -44,6 +44,27 @@ Public Class CalibrationTests
     End Sub
 
     <Fact>
+    Public Sub BlankLineIsSkippedAndAReloadClearsFlagsTheFileNoLongerSets()
+        Harness.Start()
+        Dim name = Changed("DeltaTime,0.2", vbCrLf & "DeltaTime,0.5",
+                           "Channel,RPM1,RPMd,rpm, 0, 8000, 9000, 9500, 10000, 5, 3, 0, 1, 1, 0, 0, 0,False,False,False",
+                           "Channel,RPM1,RPMd,rpm, 0, 8000, 9000, 9500, 10000, 5, 3, 0, 1, 1, 0, 0, 0,True,True,True")
+        Try
+            Assert.Empty(RunThrough(Sub()
+                                        SetF("CalFile", name)
+                                        CallM("loadcals")
+                                    End Sub))
+            Ui(Sub()
+                   Assert.Equal(0.5F, CSng(GetF("AvDT")))
+                   Assert.True(CType(GetF("Alog"), Boolean())(2))
+               End Sub)
+        Finally
+            Load("C:\Focus\DM6Cal.CSV")
+        End Try
+        Assert.False(Ui(Function() CType(GetF("Alog"), Boolean())(2)))
+    End Sub
+
+    <Fact>
     Public Sub ChannelLineScalesTheChannel()
         Harness.Start()
         Load(Changed("Channel,RPM1,RPMd,rpm, 0, 8000, 9000, 9500, 10000, 5, 3, 0, 1,",

@@ -105,10 +105,14 @@ Public Module Harness
     ''' handler opens and returns their texts, so an unexpected box fails a test instead of hanging it.
     ''' </summary>
     Public Function ClickThrough(name As String, frm As Object) As List(Of String)
+        Return RunThrough(Sub() Btn(name, frm).PerformClick())
+    End Function
+    ''' <summary>As ClickThrough, for any action on the UI thread.</summary>
+    Public Function RunThrough(act As Action) As List(Of String)
         Dim texts As New List(Of String), done As New ManualResetEventSlim(False)
         Form.BeginInvoke(New Action(Sub()
                                         Try
-                                            Btn(name, frm).PerformClick()
+                                            act()
                                         Finally
                                             done.Set()
                                         End Try
