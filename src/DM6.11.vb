@@ -33,7 +33,7 @@ Partial Public Class DM6
         Console.Write("Loading Help... ")
         ' The help file sits in the calibration file's folder: C:\cal\a.csv gives C:\cal\DM6.hlp.
         helpfile = Mid(CalFile, 1, CalFile.LastIndexOf("\") + 1) + "DM6.hlp"
-        If File.Exists(CalFile) Then
+        If File.Exists(helpfile) Then
             ih = 0
             Try
                 Using srs2 As New StreamReader(helpfile)
@@ -48,7 +48,7 @@ Partial Public Class DM6
                         ' A line starting with end, END or End stops reading, and later lines are
                         ' ignored.
                         If Len(Line) > 2 AndAlso (Mid(Line, 1, 3) = "end" Or Mid(Line, 1, 3) = "END" Or Mid(Line, 1, 3) = "End") Then Line = "END"
-                        If Line <> "END" Then
+                        If Line <> "END" AndAlso InStr(Line, ",") > 0 Then
                             ' Entries start at index 1, and ihm ends up holding the count.
                             ih = ih + 1
                             helpt(ih) = Mid(Line, InStr(Line, ",") + 1, Len(Line) - 1)
