@@ -20,6 +20,7 @@ Partial Public Class DM6
     Private Sub savecals()
         Dim Dlm As String
         Dlm = ","
+        Dim prevCulture As System.Globalization.CultureInfo = System.Threading.Thread.CurrentThread.CurrentCulture
         Try
             'Save Calibration Values
             Dim filex As System.IO.FileInfo
@@ -55,13 +56,14 @@ Partial Public Class DM6
             ' The StreamWriter creates the file or overwrites it. Values are joined with commas
             ' and never quoted, so a text value that contains a comma adds extra fields to its
             ' line.
+            System.Threading.Thread.CurrentThread.CurrentCulture = System.Globalization.CultureInfo.InvariantCulture
             Using writer As New StreamWriter(CalFile)
                 writer.WriteLine("BelviTec Dyno Monitor 6 Calibration File," & Ver.ToString)
                 writer.WriteLine("UserName," & Uname)
                 writer.WriteLine("TitleL," & titl)
                 writer.WriteLine("TitleR," & titr)
-                ' For numbers, ToString follows the current culture, so a decimal value can be
-                ' written as "1,5" and split into two fields. Str always uses a "." decimal point
+                ' For numbers, ToString follows the current culture, which is the invariant culture
+                ' while writing, so a decimal value is written with a ".". Str always uses a "." decimal point
                 ' and puts a leading space before non-negative numbers: Str(5) gives " 5".
                 writer.WriteLine("TotalHours," & TotTime.ToString)
                 writer.WriteLine("TotalKM," & TotKm.ToString)
@@ -347,9 +349,11 @@ Partial Public Class DM6
                 writer.Dispose()
 
             End Using
+            System.Threading.Thread.CurrentThread.CurrentCulture = prevCulture
             Exit Sub
 
         Catch ex As Exception
+            System.Threading.Thread.CurrentThread.CurrentCulture = prevCulture
             ' This is reached both for a failed rename or delete of the backup and for a failed
             ' write of the new file.
             MsgBox("Had trouble writing Calibration or Backup Cal file. Make sure theyre not being used by another program.")
