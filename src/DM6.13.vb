@@ -89,7 +89,7 @@ Partial Public Class DM6
                         temps = TtlVmin * 20 + Val(Mid(SendCmd, 3)) * (TTLvMax - TtlVmin) * 20 / 100
                         ' Protocol 1 sends a letter plus a hex value: lower case for throttle
                         ' commands, upper case for load commands.
-                        SendCmd = "m" + Hex(Int(temps * 6553))
+                        SendCmd = "m" + Hex(Int(temps * 653))
                     Else
                         SendCmd = "m" + Hex(Int(Mid(SendCmd, 3).Replace(" ", "")) * 653)
                     End If
@@ -319,7 +319,7 @@ Partial Public Class DM6
                     If newload < 0 Then newload = 0
                     If RPMax1 > 0 Then TrkTtl.Value = newload * 100 / RPMax1
                     TBTTL.Text = newload.ToString
-                    ComOut("TS" & Hex(Int(newload)))
+                    ComOut("TS" & Int(newload).ToString("F0").Trim)
                 End If
             Case RBT3.Checked       ' Torquw select
                 If Prot = 1 Then
@@ -327,7 +327,7 @@ Partial Public Class DM6
                     If newload < 0 Then newload = 0
                     If TorqMax1 > 0.1 Then TrkTtl.Value = newload * 100 / TorqMax1
                     TBTTL.Text = newload.ToString
-                    ComOut("TT" & Hex(Int(newload * 100)))
+                    ComOut("TT" & newload.ToString("F1").Trim)
                 End If
             Case RBT4.Checked       ' %Road select
             Case RBT5.Checked       ' other load selected
@@ -358,7 +358,7 @@ Partial Public Class DM6
                     If newload > RPMax1 Then newload = RPMax1
                     If RPMax1 > 0 Then TrkTtl.Value = newload * 100 / RPMax1
                     TBTTL.Text = newload.ToString
-                    ComOut("TS" & Hex(Int(newload)))
+                    ComOut("TS" & Int(newload).ToString("F0").Trim)
                 End If
             Case RBT3.Checked       ' Torquw select
                 If Prot = 1 Then
@@ -366,7 +366,7 @@ Partial Public Class DM6
                     If newload > TorqMax1 Then newload = TorqMax1
                     TBTTL.Text = newload.ToString
                     If TorqMax1 > 0.1 Then TrkTtl.Value = newload * 100 / TorqMax1
-                    ComOut("TT" & Hex(Int(newload)))
+                    ComOut("TT" & newload.ToString("F1").Trim)
                 End If
             Case RBT4.Checked       ' %Road select
             Case RBT5.Checked       ' other load selected
@@ -394,6 +394,7 @@ Partial Public Class DM6
                 TrkLoad.Value = newload * 100 / RPMax1
             Case RBL3.Checked       ' Torque select
                 newload = Val(TBLOAD.Text) + 0.2
+                If newload > TorqMax1 Then newload = TorqMax1
                 TBLOAD.Text = newload.ToString
                 If TorqMax1 > 0.1 Then TrkLoad.Value = newload * 100 / TorqMax1
                 ' Torque is cut to one decimal, not rounded: 12.37 is sent as "LT12.3".
