@@ -50,7 +50,7 @@ Partial Public Class DM6
                 ' into 100.
                 LoadR = Loadp * 100 / RPMax1
                 If LoadR > 100 Then : LoadR = 100 : End If
-                If LoadR < 0 Then : LoadR = 0 : End If
+                If Not (LoadR >= 0) Then : LoadR = 0 : End If
                 TrkLoad.Value = LoadR
                 ComOut("LS" & Loadp.ToString("F0").Trim)
 
@@ -60,7 +60,7 @@ Partial Public Class DM6
                 ' Only the trackbar update is guarded against a zero torque maximum; the LT
                 ' command is sent either way.
                 If TorqMax1 > 0.1 Then
-                    TrkLoad.Value = Loadp * 100 / TorqMax1
+                    TrkLoad.Value = Math.Max(TrkLoad.Minimum, Math.Min(TrkLoad.Maximum, Loadp * 100 / TorqMax1))
                 End If
                 ' Int floors, so the torque is cut to one decimal rather than rounded: 12.37 gives
                 ' "LT12.3", and -1.25 gives Int(-12.5) = -13, so "LT-1.3".
@@ -107,9 +107,9 @@ Partial Public Class DM6
                 If TBTTL.Text = "" Then : TBTTL.Text = "0" : End If
                 If Val(TBTTL.Text) < 0 Then : TBTTL.Text = "0" : End If
                 Ttlp = Val(TBTTL.Text)
-                ' Unlike load speed mode, the percentage is not clamped here, so the typed rpm
-                ' must stay within RPMax1.
-                TrkTtl.Value = Ttlp * 100 / RPMax1
+                ' The percentage is capped at the trackbar maximum, and a zero RPMax1 leaves the
+                ' bar as it is.
+                If RPMax1 > 0 Then : TrkTtl.Value = Math.Min(TrkTtl.Maximum, Ttlp * 100 / RPMax1) : End If
                 ComOut("TS" & Ttlp.ToString("F0").Trim)
             Case RBT3.Checked
                 If TBTTL.Text = "" Then : TBTTL.Text = "0" : End If
@@ -417,7 +417,7 @@ Partial Public Class DM6
             ' Threshold counts run from 0 to 255 over 0 to 4.096 V: 128 shows as 2.06.
             Fcals.TBV11.Text = (RLT1 * 4.096 / 255).ToString("F2")
             Fcals.TBV12.Text = (RUT1 * 4.096 / 255).ToString("F2")
-            Fcals.TBV21.Text = (RLT1 * 4.096 / 255).ToString("F2")
+            Fcals.TBV21.Text = (RLT2 * 4.096 / 255).ToString("F2")
             Fcals.TBV22.Text = (RUT2 * 4.096 / 255).ToString("F2")
             Dim v1 As Double
             ' Bytes2Read is 255, so channel 3 uses the same volts scale as the lines above.
