@@ -107,7 +107,7 @@ Partial Public Class DM6
                 TB.Text = VC
             End If
         End If
-        TP.Dispose()
+        If TB.BackColor <> Color.Pink Then TP.Dispose()
     End Sub
     Private Sub Burn() Handles Fcals.CalBurn
         Dim TXB(100) As Byte
