@@ -151,7 +151,7 @@ Partial Public Class DM6
                         ' The block is the "v" command, a pause, then "L" in byte 0 followed by
                         ' the calibration bytes.
                         testc(0) = 76 ' L
-                        COMport.Write(testc, 0, 94)
+                        COMport.Write(testc, 0, 52)
                         Thread.Sleep(100)
                     End If
                 Else
