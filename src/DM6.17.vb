@@ -27,15 +27,24 @@ Partial Public Class DM6
             COMport.Write("p")
         End If
         ' Twelve text characters come first and a checksum byte thirteenth; only bytes 1 to 12 are
-        ' summed. If the port is closed, contcal keeps its old bytes. A read timeout is not caught
-        ' in this method.
-        For i = 1 To 13
+        ' summed. If the port is closed, contcal keeps its old bytes. A read timeout resumes
+        ' streaming and leaves this method.
+        Try
+            For i = 1 To 13
+                If COMport.IsOpen = True Then
+                    contcal(i) = COMport.ReadByte
+                End If
+                sTemp = sTemp & Chr(contcal(i))
+                If i <> 13 Then DataSum += contcal(i)
+            Next i
+        Catch ex As System.TimeoutException
+            MsgBox("Not Fully Loaded: " & Str(i) & " Bytes of 13" & vbCr & "Try Again", vbOKOnly, "Bad Controller Calibrations Read")
+            SEREnab = True
             If COMport.IsOpen = True Then
-                contcal(i) = COMport.ReadByte
+                COMport.Write("V")
             End If
-            sTemp = sTemp & Chr(contcal(i))
-            If i <> 13 Then DataSum += contcal(i)
-        Next i
+            Exit Sub
+        End Try
         Threading.Thread.Sleep(20)
         If COMport.IsOpen = True Then
             COMport.DiscardInBuffer()
@@ -52,9 +61,8 @@ Partial Public Class DM6
         If DataSum <> (contcal(13) And 127) Then
             For i = 1 To 13
                 Console.WriteLine(sTemp)
-                DataSum += contcal(i)
             Next i
-            MsgBox("Data Checksum: " & Str(DataSum) & "   Controller Checksum: " & Str(ConfSum) & vbCr & ", Params:" & Str(pr1) & ", " & Str(pr2) & " Try Again", vbOKOnly, "Bad Controller Calibrations Read")
+            MsgBox("Data Checksum: " & Str(DataSum) & "   Controller Checksum: " & Str(contcal(13) And 127) & vbCr & ", Params:" & Str(ConfSum) & ", " & Str(pr1) & ", " & Str(pr2) & " Try Again", vbOKOnly, "Bad Controller Calibrations Read")
         Else
             RLf1 = ConfSum
             RLa1 = pr1
@@ -139,10 +147,10 @@ Partial Public Class DM6
 
                     ' A byte of 0..255 is scaled to 0..4.096 and rounded to two places: 128 shows
                     ' 2.06.
-                    Conf(Fcals.TBV11, Val((contcal(49) * 4.096 / 255).ToString("F2")))
-                    Conf(Fcals.TBV12, Val((contcal(48) * 4.096 / 255).ToString("F2")))
-                    Conf(Fcals.TBV31, Val((contcal(51) * 4.096 / 255).ToString("F2")))
-                    Conf(Fcals.TBV32, Val((contcal(50) * 4.096 / 255).ToString("F2")))
+                    Conf(Fcals.TBV11, Val((contcal(49) * 4.096 / 255).ToString("F2", Globalization.CultureInfo.InvariantCulture)))
+                    Conf(Fcals.TBV12, Val((contcal(48) * 4.096 / 255).ToString("F2", Globalization.CultureInfo.InvariantCulture)))
+                    Conf(Fcals.TBV31, Val((contcal(51) * 4.096 / 255).ToString("F2", Globalization.CultureInfo.InvariantCulture)))
+                    Conf(Fcals.TBV32, Val((contcal(50) * 4.096 / 255).ToString("F2", Globalization.CultureInfo.InvariantCulture)))
                     ' Each gain is a byte times 10000 over a 16-bit little-endian denominator, the
                     ' inverse of Denom: 120*10000/300 shows 4000. A zero denominator gives
                     ' Infinity or NaN here rather than an exception, because / yields Double.
@@ -219,14 +227,23 @@ Partial Public Class DM6
                 If COMport.IsOpen = True Then
                     COMport.Write("l")
                 End If
-                ' There is no Catch around this read, so a timeout leaves readcont before the "V"
-                ' below is sent.
-                For i = 1 To 88
+                ' A timeout in this read sends "V" and leaves readcont.
+                Try
+                    For i = 1 To 88
+                        If COMport.IsOpen = True Then
+                            contcal(i) = COMport.ReadByte
+                        End If
+                        testb(i) = contcal(i)
+                    Next i
+                Catch ex As System.TimeoutException
+                    MsgBox("Not Fully Loaded: " & Str(i) & " Bytes of 88" & vbCr & "Retry Getting Calibrations.")
+                    SEREnab = True
                     If COMport.IsOpen = True Then
-                        contcal(i) = COMport.ReadByte
+                        COMport.Write("V")
                     End If
-                    testb(i) = contcal(i)
-                Next i
+                    newTip.Dispose()
+                    Exit Sub
+                End Try
                 Dim DataSum As Integer = 0
                 ' The sum covers the raw bytes 1 to 87 and is taken before the exponent bytes
                 ' below are rewritten from 4 to 0, so it matches the bytes as the controller sent
