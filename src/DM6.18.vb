@@ -100,9 +100,7 @@ Partial Public Class DM6
     Private Sub Bpow_Click(sender As System.Object, e As System.EventArgs) Handles Bpow.Click
         If Fpow.Visible = False Then
             Fpow.CB1.Items.Clear()
-            Fhist.CB1.Items.Add("NONE")
             Fpow.CB2.Items.Clear()
-            Fhist.CB2.Items.Add("NONE")
             For i = 1 To Nch
                 Fpow.CB1.Items.Add(Alab(i))
                 Fpow.CB2.Items.Add(Alab(i))
@@ -140,6 +138,7 @@ Partial Public Class DM6
         loc = New Point(Me.Left, Me.Top)
         g = Graphics.FromImage(bm)
         g.CopyFromScreen(loc.X, loc.Y + 8, 0, 1, New Size(Me.Width * MAG, Me.Height * MAG))
+        g.Dispose()
         Dim savedialog As SaveFileDialog = New SaveFileDialog()
         Dim result As DialogResult
 
@@ -163,6 +162,7 @@ Partial Public Class DM6
         loc = Me.Bounds.Location
         g = Graphics.FromImage(bm)
         g.CopyFromScreen(loc.X, loc.Y, 0, 0, bm.Size)
+        g.Dispose()
         Dim prnDlg As New PrintDialog()
         ' The image is scaled to 88%, so a 1000 x 700 form prints at 880 x 616 from the page
         ' origin.
@@ -290,11 +290,11 @@ Partial Public Class DM6
             DrvI = 1
             ' DriveLoad sets DrVmax to 0 first, so a missing file lands here and falls back to 10.
             If DrVmax < 1.0 Then DrVmax = 10.0 ' Avoid zero in case of odd drive file
-            Console.WriteLine("Max Speed: " + Str(DrVmax) + " Mav V Scale: " + Str(Int(DrVmax / 10) * 11))
-            Fdrive.Chart1.ChartAreas(0).AxisY.Maximum = Int(DrVmax / 10) * 11
-            Fdrive.Chart1.ChartAreas(0).AxisY.MajorGrid.Interval = Int(DrVmax / 10) * 2
-            Fdrive.Chart1.ChartAreas(0).AxisY.MajorTickMark.Interval = Int(DrVmax / 10) * 2
-            Fdrive.Chart1.ChartAreas(0).AxisY.Interval = Int(DrVmax / 10) * 2
+            Console.WriteLine("Max Speed: " + Str(DrVmax) + " Mav V Scale: " + Str(Math.Max(1.0, Int(DrVmax / 10)) * 11))
+            Fdrive.Chart1.ChartAreas(0).AxisY.Maximum = Math.Max(1.0, Int(DrVmax / 10)) * 11
+            Fdrive.Chart1.ChartAreas(0).AxisY.MajorGrid.Interval = Math.Max(1.0, Int(DrVmax / 10)) * 2
+            Fdrive.Chart1.ChartAreas(0).AxisY.MajorTickMark.Interval = Math.Max(1.0, Int(DrVmax / 10)) * 2
+            Fdrive.Chart1.ChartAreas(0).AxisY.Interval = Math.Max(1.0, Int(DrVmax / 10)) * 2
         End If
     End Sub
 
@@ -387,15 +387,15 @@ Partial Public Class DM6
                     ' starts at the first point.
                     DrvF = DrvI
                     DrvI = 1
-                    ' Axis scale is Int(DrVmax / 10) * 11 with grid steps of Int(DrVmax / 10) * 2.
-                    ' For example, 80 gives a maximum of 88 and steps of 16, and the fallback of
-                    ' 10 gives 11 and 2.
+                    ' Axis scale is Int(DrVmax / 10) * 11 with grid steps of Int(DrVmax / 10) * 2,
+                    ' Int(DrVmax / 10) taken as at least 1. For example, 80 gives a maximum of 88
+                    ' and steps of 16, and the fallback of 10 or a top speed of 5 gives 11 and 2.
                     If DrVmax < 1.0 Then DrVmax = 10.0
-                    Console.WriteLine("Max Speed: " + Str(DrVmax) + " Mav V Scale: " + Str(Int(DrVmax / 10) * 11))
-                    Fdrive.Chart1.ChartAreas(0).AxisY.Maximum = Int(DrVmax / 10) * 11
-                    Fdrive.Chart1.ChartAreas(0).AxisY.MajorGrid.Interval = Int(DrVmax / 10) * 2
-                    Fdrive.Chart1.ChartAreas(0).AxisY.MajorTickMark.Interval = Int(DrVmax / 10) * 2
-                    Fdrive.Chart1.ChartAreas(0).AxisY.Interval = Int(DrVmax / 10) * 2
+                    Console.WriteLine("Max Speed: " + Str(DrVmax) + " Mav V Scale: " + Str(Math.Max(1.0, Int(DrVmax / 10)) * 11))
+                    Fdrive.Chart1.ChartAreas(0).AxisY.Maximum = Math.Max(1.0, Int(DrVmax / 10)) * 11
+                    Fdrive.Chart1.ChartAreas(0).AxisY.MajorGrid.Interval = Math.Max(1.0, Int(DrVmax / 10)) * 2
+                    Fdrive.Chart1.ChartAreas(0).AxisY.MajorTickMark.Interval = Math.Max(1.0, Int(DrVmax / 10)) * 2
+                    Fdrive.Chart1.ChartAreas(0).AxisY.Interval = Math.Max(1.0, Int(DrVmax / 10)) * 2
                     sr.Close()
                     sr.Dispose()
                 End Using
