@@ -104,13 +104,13 @@ Partial Public Class DM6
                         Write(4, A(i))
                     Next
                     WriteLine(4, ANNs)
+                    Beep()
                 Catch ex As Exception
-
+                    MsgBox("Had trouble Writing Data Log File " + DataFile + "." + vbCr + "This reading was not saved.")
                 End Try
 
-                ' A write error in the inner Try is discarded, and the beep and close still
-                ' happen.
-                Beep()
+                ' A write error in the inner Try is reported with no beep, and the close still
+                ' happens.
                 FileClose(4)
             Catch ex As Exception
                 MsgBox("Cant open the datafile file " + DataFile + "." + vbCr + "Make sure you havn't opened or removed it and let me try again.")
@@ -367,9 +367,9 @@ Partial Public Class DM6
                     Dim seq As String = CANstrt(CANi)
                     ' Each bracketed decimal code is replaced by that character, left to right.
                     ' Example: "S6[13]O" becomes "S6" + Chr(13) + "O". Val stops at the "]".
-                    While InStr(seq, "[") > 0
+                    While InStr(seq, "[") > 0 AndAlso InStr(InStr(seq, "["), seq, "]") > 0
                         Dim s1 As String = Mid(seq, 1, InStr(seq, "[") - 1)
-                        Dim s2 As String = Mid(seq, InStr(seq, "]") + 1)
+                        Dim s2 As String = Mid(seq, InStr(InStr(seq, "["), seq, "]") + 1)
                         Dim s3 As String = Chr(Val(Mid(seq, InStr(seq, "[") + 1, Len(seq) - Len(s1) + Len(s2) - 2)))
                         seq = s1 & s3 & s2
                     End While
@@ -379,6 +379,7 @@ Partial Public Class DM6
 
             Catch ex As Exception
                 MsgBox("Sorry, had a problem opening CAN port " & CANport(CANi).PortName)
+                If Not CANport(CANi).IsOpen Then Fcan.BOC.Text = "OPEN"
             End Try
         End If
 
