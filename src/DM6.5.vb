@@ -43,6 +43,8 @@ Partial Public Class DM6
                             ' BATind is raised by one before the next command runs, so execution
                             ' resumes on the line after the indexed one, not on it.
                             BATind = BATlpIndx(Loopn)
+                        Else
+                            BATlpCnt(Loopn) = 0
                         End If
                     Case "E" 'End of batch
                         BATon = False

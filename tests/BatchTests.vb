@@ -72,6 +72,17 @@ Public Class BatchTests
     End Sub
 
     <Fact>
+    Public Sub InnerLoopRunsItsBodyOnEveryPassOfTheOuterLoop()
+        Dim anns As String = GetF("ANNs")
+        StartBatch("C:\Focus\DM6Batch.BAT", "V1,=0" & vbLf & "3" & vbLf & "4" & vbLf & "V1,+1" & vbLf & "J4,2" & vbLf & "J3,2" & vbLf & "C V1 is $V1" & vbLf & "E")
+        WaitEnd()
+        Ui(Sub()
+               Assert.Contains(" V1 is  4 ", CStr(GetF("ANNs")))
+               SetF("ANNs", anns)
+           End Sub)
+    End Sub
+
+    <Fact>
     Public Sub RecordingMadeWithRecReplays()
         Dim brec As Button = Ctl("Brec")
         Ui(Sub() brec.PerformClick())
