@@ -378,6 +378,8 @@ Partial Public Class DM6
                 Catch ex As Exception
                     MsgBox(ex.ToString() & vbCr & "Had an error Backing up previous data log file:" & vbCr & savefile & " (or BAK) is being help open by another application." & vbCr & "Please CLOSE it and try again.")
                     LOG = False
+                    LogFirst = True
+                    Exit Sub
                 End Try
             End If
             Try
