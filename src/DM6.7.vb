@@ -61,6 +61,7 @@ Partial Public Class DM6
                     ' Out-of-range values are parked just past the ends of the scale (-0.01 or
                     ' 1.01), so an under- or over-range reading rests slightly beyond the end mark
                     ' instead of at it.
+                    If Double.IsNaN(angle3) Then angle3 = 0
                     If angle3 < 0 Then angle3 = -0.01
                     If angle3 > 1 Then angle3 = 1.01
                     ' The shaft runs from a hub at 0.08 of the radius out to a tip at 0.9. Corr4
@@ -84,6 +85,7 @@ Partial Public Class DM6
                     center.Y = 0.77 * y1
                     Dim angle3 As Double
                     angle3 = (A(Gch(gi)) - Amn(Gch(gi))) / (Amx(Gch(gi)) - Amn(Gch(gi)))
+                    If Double.IsNaN(angle3) Then angle3 = 0
                     If angle3 < 0 Then angle3 = -0.01
                     If angle3 > 1 Then angle3 = 1.01
                     ' 0 puts the tip at the left of the half circle and 1 at the right. Sin is
@@ -105,6 +107,7 @@ Partial Public Class DM6
                     center.Y = 0.78 * y1
                     Dim angle3 As Double
                     angle3 = (A(Gch(gi)) - Amn(Gch(gi))) / (Amx(Gch(gi)) - Amn(Gch(gi)))
+                    If Double.IsNaN(angle3) Then angle3 = 0
                     If angle3 < 0 Then angle3 = -0.01
                     If angle3 > 1 Then angle3 = 1.01
 
