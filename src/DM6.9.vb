@@ -105,7 +105,7 @@ Partial Public Class DM6
                 slist = slist & s & ", "
             Next s
 
-            ComP = Fcom.TBPort.Text
+            ComP = Val(Fcom.TBPort.Text)
             ' Str puts a leading space before positive numbers, so it is trimmed; 3 gives "COM3".
             s = "COM" & LTrim(Str(ComP))
             System.Console.WriteLine("Com Port Requested: " & s)
@@ -139,7 +139,12 @@ Partial Public Class DM6
                 COMport.BaudRate = 9600
                 COMport.ReadBufferSize = 64
                 ' Port 0, from a cancelled or non-numeric entry, is not opened.
-                If ComP <> 0 Then COMport.Open()
+                If ComP <> 0 Then
+                    Try
+                        COMport.Open()
+                    Catch e3 As Exception
+                    End Try
+                End If
             End Try
             ' Throws away any bytes buffered before this session.
             If COMport.IsOpen Then COMport.DiscardInBuffer()
@@ -148,7 +153,7 @@ Partial Public Class DM6
     End Sub
 
     Private Sub SendCom() Handles Fcom.ComSend
-        COMport.Write(Fcom.TBSend.Text)
+        If COMport.IsOpen Then COMport.Write(Fcom.TBSend.Text)
         System.Console.WriteLine("Instantly Sent: " & Fcom.TBSend.Text)
     End Sub
 
@@ -168,7 +173,7 @@ Partial Public Class DM6
         lhs.Y = 0.99 * Vert(vi).Height : rhs.Y = lhs.Y
         ' A zero Amx leaves the line with zero length.
         If Amx(Vch(vi)) Then lhs.Y = (0.99 - (A(Vch(vi)) / Amx(Vch(vi))) * 0.8) * Vert(vi).Height
-        If A(Vch(vi)) < AA1(Vch(vi)) Then 'bottom and no target clipping
+        If A(Vch(vi)) < AA1(Vch(vi)) OrElse Amx(Vch(vi)) = 0 Then 'bottom and no target clipping
             e.Graphics.DrawLine(aVpen, lhs, rhs)
             Exit Sub
         End If

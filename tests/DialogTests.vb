@@ -20,6 +20,9 @@ Public Class ComDialogTests
         Assert.Equal("OPEN", Ui(Function() Ctl("LSTAT", fc).Text))
         Assert.True(WaitFor(Function() GetF("COMok"), 20000))
         Assert.Empty(ClickThrough("B10", fc))
+        ' SEND with the port closed sends nothing and raises no error.
+        Ui(Sub() Ctl("TBSend", fc).Text = "V")
+        CallM("SendCom")
         Ui(Sub()
                Assert.Equal("CLOSED", Ctl("LSTAT", fc).Text)
                fc.Hide() : SetF("ComBR", br0)
