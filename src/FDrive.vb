@@ -34,6 +34,7 @@ Public Class FDrive
     Private Sub Abort_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Babort.Click
         RaiseEvent CloseDrv()
         DM6.DrvOn = False
+        BStart.Text = "START"
     End Sub
 
     Private Sub BConOL_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Bfull.Click
