@@ -70,25 +70,30 @@ Public Class Fchan
         Me.ComboColor.SelectedIndex = Acol(iCh)
         TBname.Text = Anam(iCh)
         TBUnit.Text = Aunt(iCh)
-        TBFact.Text = Afkt(iCh)
-        TBOFF.Text = Aof(iCh)
-        TBFilt.Text = Aflt(iCh)
+        TBFact.Text = inv(Afkt(iCh))
+        TBOFF.Text = inv(Aof(iCh))
+        TBFilt.Text = inv(Aflt(iCh))
         TBCod.Text = acod(iCh)
-        TBMin.Text = Amn(iCh)
-        TBMax.Text = Amx(iCh)
-        TBA1.Text = AA1(iCh)
-        TBA2.Text = AA2(iCh)
-        TBA3.Text = aa3(iCh)
+        TBMin.Text = inv(Amn(iCh))
+        TBMax.Text = inv(Amx(iCh))
+        TBA1.Text = inv(AA1(iCh))
+        TBA2.Text = inv(AA2(iCh))
+        TBA3.Text = inv(aa3(iCh))
         TBDEC.Text = Adig(iCh)
         TBwidth.Text = Athk(iCh)
-        Tbmaj.Text = Amaj(iCh)
-        TBmnr.Text = Amnr(iCh)
+        Tbmaj.Text = inv(Amaj(iCh))
+        TBmnr.Text = inv(Amnr(iCh))
         CBLog.Checked = Alog(iCh)
         CBAlo.Checked = Alo(iCh)
         CBAhi.Checked = Ahi(iCh)
         Console.WriteLine("Fill CHAN " & Str(iCh))
         CHRT.Series(0).Points.Clear()
     End Sub
+
+    ' Val reads only a period as decimal separator, so values are shown that way.
+    Private Function inv(ByVal v As Single) As String
+        Return v.ToString(System.Globalization.CultureInfo.InvariantCulture)
+    End Function
 
     Private Sub pull()
 
