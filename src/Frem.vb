@@ -52,4 +52,13 @@ Public Class Frem
     Private Sub BV5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BV5.Click
         VR(5) = Val(Lv.Text.Trim)
     End Sub
+    Private Sub BV6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BV6.Click
+        VR(6) = Val(Lv.Text.Trim)
+    End Sub
+    Private Sub BV7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BV7.Click
+        VR(7) = Val(Lv.Text.Trim)
+    End Sub
+    Private Sub BV8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BV8.Click
+        VR(8) = Val(Lv.Text.Trim)
+    End Sub
 End Class
