@@ -11,8 +11,8 @@ Public Class flog
         ' always falls back to the controller rate.
         DM6.logint = Val(TBInterval.Text)
         If DM6.logint < DM6.AvDT Then
-            ' Truncates to milliseconds, e.g. AvDT 0.12345 gives 0.123.
-            DM6.logint = Int(DM6.AvDT * 1000) / 1000    'prevent logging faster than we ping the controller
+            ' Rounds up to milliseconds, e.g. AvDT 0.12345 gives 0.124.
+            DM6.logint = -Int(-DM6.AvDT * 1000) / 1000    'prevent logging faster than we ping the controller
 
         End If
         Me.Hide()
@@ -56,6 +56,7 @@ Public Class flog
                 ButFile.Text = DM6.savefile
             End If
         End With
+        a.Dispose()
 
     End Sub
 End Class
