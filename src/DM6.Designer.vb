@@ -1023,7 +1023,7 @@ Partial Class DM6
         'LL1
         '
         Me.LL1.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.LL1.Location = New System.Drawing.Point(485, Bytes2Read)
+        Me.LL1.Location = New System.Drawing.Point(485, 255)
         Me.LL1.Name = "LL1"
         Me.LL1.Size = New System.Drawing.Size(44, 23)
         Me.LL1.TabIndex = 52
@@ -1033,7 +1033,7 @@ Partial Class DM6
         'LL2
         '
         Me.LL2.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.LL2.Location = New System.Drawing.Point(530, Bytes2Read)
+        Me.LL2.Location = New System.Drawing.Point(530, 255)
         Me.LL2.Name = "LL2"
         Me.LL2.Size = New System.Drawing.Size(44, 23)
         Me.LL2.TabIndex = 53
@@ -1043,7 +1043,7 @@ Partial Class DM6
         'LL3
         '
         Me.LL3.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.LL3.Location = New System.Drawing.Point(574, Bytes2Read)
+        Me.LL3.Location = New System.Drawing.Point(574, 255)
         Me.LL3.Name = "LL3"
         Me.LL3.Size = New System.Drawing.Size(44, 23)
         Me.LL3.TabIndex = 54
@@ -1053,7 +1053,7 @@ Partial Class DM6
         'LL4
         '
         Me.LL4.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.LL4.Location = New System.Drawing.Point(620, Bytes2Read)
+        Me.LL4.Location = New System.Drawing.Point(620, 255)
         Me.LL4.Name = "LL4"
         Me.LL4.Size = New System.Drawing.Size(44, 23)
         Me.LL4.TabIndex = 55
@@ -1063,7 +1063,7 @@ Partial Class DM6
         'LL5
         '
         Me.LL5.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.LL5.Location = New System.Drawing.Point(664, Bytes2Read)
+        Me.LL5.Location = New System.Drawing.Point(664, 255)
         Me.LL5.Name = "LL5"
         Me.LL5.Size = New System.Drawing.Size(44, 23)
         Me.LL5.TabIndex = 56
