@@ -7,7 +7,7 @@ Partial Public Class DM6
     '***************ALARM ARRAYS**********************************
     '***************OTHERS**********************************
     ''' <summary>
-    ''' Also serves as the full-scale count when channel 3 thresholds are converted to volts.
+    ''' The number of bytes each read of the server link asks for, and the size of its buffer.
     ''' </summary>
     Const Bytes2Read As Integer = 255
 
@@ -420,10 +420,9 @@ Partial Public Class DM6
             Fcals.TBV21.Text = (RLT2 * 4.096 / 255).ToString("F2")
             Fcals.TBV22.Text = (RUT2 * 4.096 / 255).ToString("F2")
             Dim v1 As Double
-            ' Bytes2Read is 255, so channel 3 uses the same volts scale as the lines above.
-            v1 = RLT3 * 4.096 / Bytes2Read
+            v1 = RLT3 * 4.096 / 255
             Fcals.TBV31.Text = v1.ToString("F2")
-            v1 = RUT3 * 4.096 / Bytes2Read
+            v1 = RUT3 * 4.096 / 255
             Fcals.TBV32.Text = v1.ToString("F2")
             Fcals.TBSKP1.Text = KPR1
             Fcals.TBSKI1.Text = KIR1

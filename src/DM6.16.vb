@@ -35,12 +35,12 @@ Partial Public Class DM6
                     contcal(2) = 1
                     Fcals.TBPPR3.Text = "1"
                 End If
-                If contcal(1) > Bytes2Read Then
-                    contcal(1) = Bytes2Read
+                If contcal(1) > 255 Then
+                    contcal(1) = 255
                     Fcals.TBppr1.Text = "255"
                 End If
-                If contcal(2) > Bytes2Read Then
-                    contcal(2) = Bytes2Read
+                If contcal(2) > 255 Then
+                    contcal(2) = 255
                     Fcals.TBPPR3.Text = "255"
                 End If
                 ' Sixteen-bit values go high byte first in the higher index. For example, 1000
@@ -182,16 +182,16 @@ Partial Public Class DM6
                     contcal(3) = 1
                     Fcals.TBPPR3.Text = "1"
                 End If
-                If contcal(1) > Bytes2Read Then
-                    contcal(1) = Bytes2Read
+                If contcal(1) > 255 Then
+                    contcal(1) = 255
                     Fcals.TBppr1.Text = "255"
                 End If
-                If contcal(2) > Bytes2Read Then
-                    contcal(2) = Bytes2Read
+                If contcal(2) > 255 Then
+                    contcal(2) = 255
                     Fcals.TBPPR2.Text = "255"
                 End If
-                If contcal(3) > Bytes2Read Then
-                    contcal(3) = Bytes2Read
+                If contcal(3) > 255 Then
+                    contcal(3) = 255
                     Fcals.TBPPR3.Text = "255"
                 End If
                 ' The first voltage of each pair is raised by one count. For example, 2.048 V
