@@ -2,7 +2,7 @@ Imports System.Reflection
 Imports System.Windows.Forms.DataVisualization.Charting
 
 ''' <summary>
-''' The buttons, chart clicks and dialog events joined in issue 4, driven as the user drives them.
+''' The main window's buttons, chart clicks and dialog events, driven as the user drives them.
 ''' With ContComPort 0 the commands wait in the SC queue, which the timer pops every 200 ms, so
 ''' each click and the look at SC run in one call on the UI thread. The tare test links the
 ''' controller stand-in (ControllerLink) as well.
