@@ -1,4 +1,4 @@
-' Stands in for the remote dyno server that the program's ONLINE link (Fcom, DM6.8.vb) connects to.
+' Stands in for the remote dyno server that the program's ONLINE link (Fcom, DM6.DefaultsComsAndServer.vb) connects to.
 ' Listens on 127.0.0.1 at the IPort of the calibration file (or the port given), and:
 ' - takes "/CONNECT|DM<code>" and answers "/SELECT|<dynos>": the dyno it plays plus the codes of
 '   the other connected clients;
