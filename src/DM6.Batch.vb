@@ -331,7 +331,7 @@ Partial Public Class DM6
                         If BATcmd(BATind) = "Z" Then ComOut("Z")
                         If BATcmd(BATind) = "Z1" Then ComOut("Z1")
                         If BATcmd(BATind) = "Z2" Then ComOut("Z2")
-                        If BATcmd(BATind) = "ZT" Then BC15_Click(Nothing, Nothing) 'reset total distance while running
+                        If BATcmd(BATind) = "ZT" Then BUTime_Click(Nothing, Nothing) 'reset total distance while running
                         If BATcmd(BATind) = "ZO" Then dist1 = 0 'reset odometer
                 End Select
 

@@ -20,7 +20,7 @@ Partial Public Class DM6
         Next
         End
     End Sub
-    Private Sub BC15_Click(sender As System.Object, e As System.EventArgs) Handles BUTime.Click
+    Private Sub BUTime_Click(sender As System.Object, e As System.EventArgs) Handles BUTime.Click
         ' Resets the time origin so the cleared charts restart at 0.
         Tzero = time
         Chart1.ChartAreas(0).AxisX.Minimum = 0

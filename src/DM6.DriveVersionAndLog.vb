@@ -23,7 +23,7 @@ Partial Public Class DM6
 
     'Others
 
-    Private Sub BC6_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BBat.Click
+    Private Sub BBat_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BBat.Click
         If FBAT.Visible Then
             FBAT.Hide()
         Else

@@ -93,7 +93,7 @@ Partial Public Class DM6
 
     End Sub
 
-    Private Sub Button34_Click(sender As System.Object, e As System.EventArgs) Handles Bodo.Click
+    Private Sub Bodo_Click(sender As System.Object, e As System.EventArgs) Handles Bodo.Click
         dist1 = 0 'For Testing Only !!!!!!
     End Sub
 
@@ -126,7 +126,7 @@ Partial Public Class DM6
         Fpow.Hide()
     End Sub
 
-    Private Sub Button24_Click(sender As System.Object, e As System.EventArgs) Handles BScrn.Click
+    Private Sub BScrn_Click(sender As System.Object, e As System.EventArgs) Handles BScrn.Click
         Dim bm As Bitmap
         Dim loc As Point
         Dim g As Graphics = Nothing
@@ -154,7 +154,7 @@ Partial Public Class DM6
         bm.Dispose()
     End Sub
 
-    Private Sub Button25_Click(sender As System.Object, e As System.EventArgs) Handles Bprint.Click
+    Private Sub Bprint_Click(sender As System.Object, e As System.EventArgs) Handles Bprint.Click
         Dim bm As Bitmap
         Dim loc As Point
         Dim g As Graphics = Nothing

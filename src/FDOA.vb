@@ -10,7 +10,7 @@ Public Class FDOA
     End Sub
 
     Public Event ComSet()
-    Private Sub Button8_Click(sender As Object, e As System.EventArgs) Handles Bsave.Click
+    Private Sub Bsave_Click(sender As Object, e As System.EventArgs) Handles Bsave.Click
         RaiseEvent ComSet() 'this button will save all the settings
     End Sub
     ''' <summary>
@@ -20,7 +20,7 @@ Public Class FDOA
         Me.Hide()
     End Sub
     Public Event Help()
-    Private Sub Button1_Click(sender As Object, e As System.EventArgs) Handles Bhelp.Click
+    Private Sub Bhelp_Click(sender As Object, e As System.EventArgs) Handles Bhelp.Click
         ' Set before raising Help so the handler sees which dialog asked.
         DM6.helps = "DOA"
         RaiseEvent Help()

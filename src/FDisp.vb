@@ -12,7 +12,7 @@ Public Event DisSave()
         e.Cancel = True
     End Sub
 
-    Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Babort.Click
+    Private Sub Babort_Click(sender As Object, e As EventArgs) Handles Babort.Click
         Me.Hide()
     End Sub
 

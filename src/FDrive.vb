@@ -13,7 +13,7 @@ Public Class FDrive
         RaiseEvent CloseDrv()
     End Sub
 
-    Private Sub Button8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BStart.Click
+    Private Sub BStart_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BStart.Click
         ' The flag is toggled before the text checks, and those checks read the button label left
         ' by the previous press.
         DM6.DrvOn = Not DM6.DrvOn
@@ -41,7 +41,7 @@ Public Class FDrive
         Me.WindowState = FormWindowState.Maximized
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Bhelp.Click
+    Private Sub Bhelp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Bhelp.Click
         DM6.helps = "DRV"
         RaiseEvent Help()
     End Sub

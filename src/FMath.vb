@@ -16,7 +16,7 @@ Public Class FMath
     Public Event Mathinc()
     Public Event Mathdec()
 
-    Private Sub Button8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Bsave.Click
+    Private Sub Bsave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Bsave.Click
         RaiseEvent MathSet()
     End Sub
 

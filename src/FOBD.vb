@@ -17,7 +17,7 @@ Public Class FOBD
         e.Cancel = True
     End Sub
 
-    Sub Button8_Click(sender As System.Object, e As System.EventArgs) Handles Babort.Click
+    Sub Babort_Click(sender As System.Object, e As System.EventArgs) Handles Babort.Click
         Me.Hide()
     End Sub
 
@@ -34,7 +34,7 @@ Public Class FOBD
         RaiseEvent OBDCon()
     End Sub
 
-    Private Sub Button1_Click(sender As System.Object, e As System.EventArgs) Handles Bhelp.Click
+    Private Sub Bhelp_Click(sender As System.Object, e As System.EventArgs) Handles Bhelp.Click
         ' Set this before raising Help so the handler sees which screen asked for help.
         My.Forms.DM6.helps = "OBD"
         RaiseEvent Help()

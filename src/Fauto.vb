@@ -16,7 +16,7 @@ Public Class Fauto
         Hide()
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Bhelp.Click
+    Private Sub Bhelp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Bhelp.Click
         ' Assigned before raising help so a handler can read it.
         DM6.helps = "DAT"
         RaiseEvent help()

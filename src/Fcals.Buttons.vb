@@ -15,7 +15,7 @@ Partial Public Class Fcals
     ''' <summary>
     ''' Raises CalSave while the form stays open, so the user can keep editing after saving.
     ''' </summary>
-    Private Sub Button8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButSet.Click
+    Private Sub ButSet_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButSet.Click
         RaiseEvent CalSave()
     End Sub
 
@@ -27,7 +27,7 @@ Partial Public Class Fcals
         Me.Hide()
     End Sub
 
-    Private Sub Button9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButRead.Click
+    Private Sub ButRead_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButRead.Click
         RaiseEvent CalRead()
     End Sub
 
@@ -58,7 +58,7 @@ Partial Public Class Fcals
 
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButCTare.Click
+    Private Sub ButCTare_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButCTare.Click
         RaiseEvent Tare1()
     End Sub
 

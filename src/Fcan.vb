@@ -26,7 +26,7 @@ Partial Public Class Fcan
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         RaiseEvent SendCAN()
     End Sub
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BOC.Click
+    Private Sub BOC_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BOC.Click
         RaiseEvent CANO_C()
     End Sub
 

@@ -28,12 +28,12 @@ Public Class Fchan
     ''' <summary>
     ''' Pull first so SavChan handlers see the values now in the controls.
     ''' </summary>
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BSav.Click
+    Private Sub BSav_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BSav.Click
         Call pull()
         RaiseEvent SavChan()
     End Sub
 
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BAbrt.Click
+    Private Sub BAbrt_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BAbrt.Click
         Me.Hide()
     End Sub
 

@@ -13,7 +13,7 @@ Public Class Fcom
         e.Cancel = True
     End Sub
 
-    Private Sub Button8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Bsave.Click
+    Private Sub Bsave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Bsave.Click
         RaiseEvent ComSet()
     End Sub
 
@@ -34,7 +34,7 @@ Public Class Fcom
         RaiseEvent InterCon()
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Bhelp.Click
+    Private Sub Bhelp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Bhelp.Click
         ' Set before raising Help, because handlers run synchronously inside RaiseEvent.
         DM6.helps = "COM"
         RaiseEvent Help()

@@ -8,7 +8,7 @@ Public Class FgrafCal
     ''' <summary>
     ''' SET only raises ParaSave; the dialog stays open.
     ''' </summary>
-    Private Sub Button8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Bsave.Click
+    Private Sub Bsave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Bsave.Click
         RaiseEvent ParaSave()
     End Sub
     Private Sub Abort_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Babort.Click

@@ -11,7 +11,7 @@ Public Class Fhist
     ''' <summary>
     ''' HistSet carries no data, and the form stays open.
     ''' </summary>
-    Private Sub Button8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Bsave.Click
+    Private Sub Bsave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Bsave.Click
         RaiseEvent HistSet()
     End Sub
 

@@ -7,7 +7,7 @@ Public Class Fpow
         e.Cancel = True     'Only Hide() do NOT unload...
     End Sub
 
-    Private Sub Button8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Bsave.Click
+    Private Sub Bsave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Bsave.Click
         ' SET leaves the dialog visible.
         RaiseEvent FSet()
     End Sub

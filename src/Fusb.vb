@@ -9,7 +9,7 @@ Public Class Fusb
     End Sub
 
     Public Event ComSet() 'SET PORT OPTIONS
-    Private Sub Button8_Click(sender As System.Object, e As System.EventArgs) Handles Bsave.Click
+    Private Sub Bsave_Click(sender As System.Object, e As System.EventArgs) Handles Bsave.Click
         RaiseEvent ComSet()
     End Sub
 
@@ -28,7 +28,7 @@ Public Class Fusb
     End Sub
 
     Public Event Help()
-    Private Sub Button1_Click(sender As System.Object, e As System.EventArgs) Handles Bhelp.Click
+    Private Sub Bhelp_Click(sender As System.Object, e As System.EventArgs) Handles Bhelp.Click
         ' Set before raising Help, so any handler already sees "COM".
         DM6.helps = "COM"
         RaiseEvent Help()

@@ -6,7 +6,7 @@ Public Class flog
       e.Cancel = True
    End Sub
 
-    Private Sub Button8_Click(sender As System.Object, e As System.EventArgs) Handles Bsave.Click
+    Private Sub Bsave_Click(sender As System.Object, e As System.EventArgs) Handles Bsave.Click
         ' Val reads only leading digits and gives 0 for empty or non-numeric text, so such input
         ' always falls back to the controller rate.
         DM6.logint = Val(TBInterval.Text)
