@@ -6,13 +6,13 @@ Public Class flog
       e.Cancel = True
    End Sub
 
-    Private Sub Button8_Click(sender As System.Object, e As System.EventArgs) Handles Bsave.Click
+    Private Sub Bsave_Click(sender As System.Object, e As System.EventArgs) Handles Bsave.Click
         ' Val reads only leading digits and gives 0 for empty or non-numeric text, so such input
         ' always falls back to the controller rate.
         DM6.logint = Val(TBInterval.Text)
         If DM6.logint < DM6.AvDT Then
-            ' Truncates to milliseconds, e.g. AvDT 0.12345 gives 0.123.
-            DM6.logint = Int(DM6.AvDT * 1000) / 1000    'prevent logging faster than we ping the controller
+            ' Rounds up to milliseconds, e.g. AvDT 0.12345 gives 0.124.
+            DM6.logint = -Int(-DM6.AvDT * 1000) / 1000    'prevent logging faster than we ping the controller
 
         End If
         Me.Hide()
@@ -56,6 +56,7 @@ Public Class flog
                 ButFile.Text = DM6.savefile
             End If
         End With
+        a.Dispose()
 
     End Sub
 End Class

@@ -23,7 +23,7 @@ Partial Public Class DM6
 
     'Others
 
-    Private Sub BC6_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BBat.Click
+    Private Sub BBat_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BBat.Click
         If FBAT.Visible Then
             FBAT.Hide()
         Else
@@ -378,6 +378,8 @@ Partial Public Class DM6
                 Catch ex As Exception
                     MsgBox(ex.ToString() & vbCr & "Had an error Backing up previous data log file:" & vbCr & savefile & " (or BAK) is being help open by another application." & vbCr & "Please CLOSE it and try again.")
                     LOG = False
+                    LogFirst = True
+                    Exit Sub
                 End Try
             End If
             Try
