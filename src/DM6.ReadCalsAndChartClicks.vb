@@ -59,9 +59,7 @@ Partial Public Class DM6
         ' Only the low seven bits are compared, so a sum of 300 matches a checksum byte of 44.
         ' RLf1, RLa1 and RLm1 change only on a match.
         If DataSum <> (contcal(13) And 127) Then
-            For i = 1 To 13
-                Console.WriteLine(sTemp)
-            Next i
+            Console.WriteLine(sTemp)
             MsgBox("Data Checksum: " & Str(DataSum) & "   Controller Checksum: " & Str(contcal(13) And 127) & vbCr & ", Params:" & Str(ConfSum) & ", " & Str(pr1) & ", " & Str(pr2) & " Try Again", vbOKOnly, "Bad Controller Calibrations Read")
         Else
             RLf1 = ConfSum

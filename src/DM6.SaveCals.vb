@@ -62,8 +62,9 @@ Partial Public Class DM6
                 writer.WriteLine("UserName," & Uname)
                 writer.WriteLine("TitleL," & titl)
                 writer.WriteLine("TitleR," & titr)
-                ' For numbers, ToString follows the current culture, which is the invariant culture
-                ' while writing, so a decimal value is written with a ".". Str always uses a "." decimal point
+                ' For numbers, ToString follows the current culture, which is the invariant
+                ' culture while writing, so a decimal value is written with a ".". Str always uses
+                ' a "." decimal point
                 ' and puts a leading space before non-negative numbers: Str(5) gives " 5".
                 writer.WriteLine("TotalHours," & TotTime.ToString)
                 writer.WriteLine("TotalKM," & TotKm.ToString)

@@ -50,7 +50,7 @@ Partial Public Class DM6
                 ' into 100.
                 LoadR = Loadp * 100 / RPMax1
                 If LoadR > 100 Then : LoadR = 100 : End If
-                If Not (LoadR >= 0) Then : LoadR = 0 : End If
+                If LoadR < 0 Or Single.IsNaN(LoadR) Then : LoadR = 0 : End If
                 TrkLoad.Value = LoadR
                 ComOut("LS" & Loadp.ToString("F0").Trim)
 

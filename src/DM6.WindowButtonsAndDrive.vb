@@ -290,11 +290,12 @@ Partial Public Class DM6
             DrvI = 1
             ' DriveLoad sets DrVmax to 0 first, so a missing file lands here and falls back to 10.
             If DrVmax < 1.0 Then DrVmax = 10.0 ' Avoid zero in case of odd drive file
-            Console.WriteLine("Max Speed: " + Str(DrVmax) + " Mav V Scale: " + Str(Math.Max(1.0, Int(DrVmax / 10)) * 11))
-            Fdrive.Chart1.ChartAreas(0).AxisY.Maximum = Math.Max(1.0, Int(DrVmax / 10)) * 11
-            Fdrive.Chart1.ChartAreas(0).AxisY.MajorGrid.Interval = Math.Max(1.0, Int(DrVmax / 10)) * 2
-            Fdrive.Chart1.ChartAreas(0).AxisY.MajorTickMark.Interval = Math.Max(1.0, Int(DrVmax / 10)) * 2
-            Fdrive.Chart1.ChartAreas(0).AxisY.Interval = Math.Max(1.0, Int(DrVmax / 10)) * 2
+            Dim vstep As Single = Math.Max(1, Int(DrVmax / 10))
+            Console.WriteLine("Max Speed: " + Str(DrVmax) + " Mav V Scale: " + Str(vstep * 11))
+            Fdrive.Chart1.ChartAreas(0).AxisY.Maximum = vstep * 11
+            Fdrive.Chart1.ChartAreas(0).AxisY.MajorGrid.Interval = vstep * 2
+            Fdrive.Chart1.ChartAreas(0).AxisY.MajorTickMark.Interval = vstep * 2
+            Fdrive.Chart1.ChartAreas(0).AxisY.Interval = vstep * 2
         End If
     End Sub
 
@@ -387,15 +388,16 @@ Partial Public Class DM6
                     ' starts at the first point.
                     DrvF = DrvI
                     DrvI = 1
-                    ' Axis scale is Int(DrVmax / 10) * 11 with grid steps of Int(DrVmax / 10) * 2,
-                    ' Int(DrVmax / 10) taken as at least 1. For example, 80 gives a maximum of 88
-                    ' and steps of 16, and the fallback of 10 or a top speed of 5 gives 11 and 2.
+                    ' Axis scale is vstep * 11 with grid steps of vstep * 2, where vstep is
+                    ' Int(DrVmax / 10) but at least 1. For example, 80 gives a maximum of 88 and
+                    ' steps of 16, and the fallback of 10 or a top speed of 5 gives 11 and 2.
                     If DrVmax < 1.0 Then DrVmax = 10.0
-                    Console.WriteLine("Max Speed: " + Str(DrVmax) + " Mav V Scale: " + Str(Math.Max(1.0, Int(DrVmax / 10)) * 11))
-                    Fdrive.Chart1.ChartAreas(0).AxisY.Maximum = Math.Max(1.0, Int(DrVmax / 10)) * 11
-                    Fdrive.Chart1.ChartAreas(0).AxisY.MajorGrid.Interval = Math.Max(1.0, Int(DrVmax / 10)) * 2
-                    Fdrive.Chart1.ChartAreas(0).AxisY.MajorTickMark.Interval = Math.Max(1.0, Int(DrVmax / 10)) * 2
-                    Fdrive.Chart1.ChartAreas(0).AxisY.Interval = Math.Max(1.0, Int(DrVmax / 10)) * 2
+                    Dim vstep As Single = Math.Max(1, Int(DrVmax / 10))
+                    Console.WriteLine("Max Speed: " + Str(DrVmax) + " Mav V Scale: " + Str(vstep * 11))
+                    Fdrive.Chart1.ChartAreas(0).AxisY.Maximum = vstep * 11
+                    Fdrive.Chart1.ChartAreas(0).AxisY.MajorGrid.Interval = vstep * 2
+                    Fdrive.Chart1.ChartAreas(0).AxisY.MajorTickMark.Interval = vstep * 2
+                    Fdrive.Chart1.ChartAreas(0).AxisY.Interval = vstep * 2
                     sr.Close()
                     sr.Dispose()
                 End Using
