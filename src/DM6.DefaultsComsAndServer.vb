@@ -230,8 +230,14 @@ Partial Public Class DM6
             ' An empty baud answer keeps the previous rate.
             If MissCOM <> "" Then ComBR = Val(MissCOM)
             COMport.BaudRate = ComBR
-            ' Port 0 means offline: nothing is opened and COMs stays "NOCOM".
-            If ComP <> 0 Then COMport.Open()
+            ' Port 0 means offline: nothing is opened and COMs stays "NOCOM", as it does when the
+            ' new port does not open either.
+            If ComP <> 0 Then
+                Try
+                    COMport.Open()
+                Catch e3 As Exception
+                End Try
+            End If
         End Try
         ' COMs records the port only when it really opened.
         If COMport.IsOpen Then

@@ -137,7 +137,8 @@ Partial Public Class DM6
         End If
         If CompISO Then
             ' Example: A(23) 25 and A(25) 50 give (0.6 + 0.0027*25^2.13)*50/100, about 1.58.
-            PvH2O = ((0.6 + 0.0027 * A(23) ^ 2.13) * A(25)) / 100  'm-bar
+            ' Below 0 degrees the 0 degree value is used: a negative base to the power 2.13 is NaN.
+            PvH2O = ((0.6 + 0.0027 * Math.Max(A(23), 0) ^ 2.13) * A(25)) / 100  'm-bar
             Pdry = A(24) - PvH2O
             ' Equals 1 when Pdry is 99 and A(23) is 25; clamped to 0.9 to 1.1 below.
             CompFact = ((99 / Pdry) ^ 1.2) * (((A(23) + 273) / 298) ^ 0.6)
@@ -149,6 +150,7 @@ Partial Public Class DM6
         ' Math channels run before the scaling loop, so their inputs read A() from the previous
         ' cycle, while their results go to raw(37) to raw(40) and are scaled in this same cycle.
         For i = 1 To 4 'Math Channels
+            tmpMat = raw(36 + i) ' so a result not computed below keeps this channel's last value
             mi1 = (Mcon1(i))
             If Mch1(i) > 0 Then mi1 = A(Mch1(i))
             mi2 = (Mcon2(i))
@@ -169,7 +171,7 @@ Partial Public Class DM6
                     tmpMat = (mi1 ^ Mexp(i)) * mi2
                 Case 4
                     ' When the divisor is within MinNum of zero or the quotient reaches 1E+20,
-                    ' tmpMat is left unchanged.
+                    ' the channel keeps its last value.
                     If Math.Abs(mi2) > MinNum And ((mi1 ^ Mexp(i)) / mi2) < 1E+20 Then tmpMat = (mi1 ^ Mexp(i)) / mi2
             End Select
             ' A negative base with a fractional Mexp gives NaN. The check then keeps the last good
@@ -242,10 +244,10 @@ Partial Public Class DM6
                             ' otherwise a comma-separated one is appended.
                             If SC = "" Then SC = "O" & Str(AOTmp(i)).Trim : Console.WriteLine("AO Sending: " & SC) Else SC = SC & ",O" & Str(AOTmp(i)).Trim
                         Case 1
-                            ' Sent as four hex digits scaled by 655.35, so 100 becomes FFFF.
-                            ' Values of AOSP(AOC) above 100 give five digits, and the padding
-                            ' count goes negative.
-                            If SC = "" Then SC = "O" & ACH(AOC) & New String("0", 4 - Len(Hex(655.35 * AOSP(AOC)))) & Hex(655.35 * AOSP(AOC)) : Console.WriteLine("AO Sending: " & SC) Else SC = SC & ",O" & ACH(AOC) & New String("0", 4 - Len(Hex(655.35 * AOSP(AOC)))) & Hex(655.35 * AOSP(AOC))
+                            ' Sent as four hex digits scaled by 655.35, so 100 becomes FFFF;
+                            ' outputs above 100 are sent as 100, as five digits would not fit.
+                            Dim aoHex As String = Hex(655.35 * Math.Min(AOTmp(i), 100))
+                            If SC = "" Then SC = "O" & ACH(i) & New String("0", 4 - Len(aoHex)) & aoHex : Console.WriteLine("AO Sending: " & SC) Else SC = SC & ",O" & ACH(i) & New String("0", 4 - Len(aoHex)) & aoHex
                     End Select
                 End If
             End If
@@ -465,13 +467,17 @@ Partial Public Class DM6
                                 tmp = CANsr
                             End If
                             tmp = tmp.Trim(vbCr, " ")
-                            ' Convert.ToInt64 throws on any character that is not hex. A nonzero
+                            ' Convert.ToInt64 throws on any character that is not hex (a CR, the
+                            ' next frame, noise); the channel then keeps its last value. A nonzero
                             ' CANdch is the target offset above raw(56).
-                            If Len(tmp) > 0 Then raw(CANdch(k, L) + 56) = Convert.ToInt64(tmp, 16)
-                            If Fcan.Visible And Fcan.CBCH.SelectedIndex + 1 = k And Fcan.TBadd.Text = CANad(k) Then
-                                If tmp = "" Then tmp = "0"
-                                CLD(L).Text = Convert.ToInt64(tmp, 16)
-                            End If
+                            Try
+                                If Len(tmp) > 0 Then raw(CANdch(k, L) + 56) = Convert.ToInt64(tmp, 16)
+                                If Fcan.Visible And Fcan.CBCH.SelectedIndex + 1 = k And Fcan.TBadd.Text = CANad(k) Then
+                                    If tmp = "" Then tmp = "0"
+                                    CLD(L).Text = Convert.ToInt64(tmp, 16)
+                                End If
+                            Catch ex As Exception
+                            End Try
                         End If
                     Next L
                 End If

@@ -11,9 +11,10 @@ Partial Public Class DM6
     Inherits System.Windows.Forms.Form
 
     Private Sub PD4(sender As Object, e As System.IO.Ports.SerialDataReceivedEventArgs)
-        ' Runs on the serial port's event thread; it records when port 4 last received data.
+        ' Runs on the serial port's event thread; it records when port 4 last received data, and
+        ' the button is coloured on the UI thread.
         PRFTlast(4) = time.TotalSeconds
-        PRFbuts(4).BackColor = butcol1
+        If IsHandleCreated Then BeginInvoke(New MethodInvoker(Sub() PRFbuts(4).BackColor = butcol1))
     End Sub
     Private Sub setobd() Handles FOBD.OBDSet
         For i As Integer = 1 To 8
@@ -51,6 +52,7 @@ Partial Public Class DM6
                 ' Str puts a leading space before positive numbers, hence Trim; a non-numeric port
                 ' box gives Val = 0 and the name COM0.
                 PRFport(4).PortName = "COM" & Str(PRFCom(4)).Trim
+                PRFport(4).BaudRate = PRFBR(4)
                 PRFport(4).Open()
                 FOBD.LSTAT.Text = "OPEN"
                 Console.WriteLine("OBD Port OPEN ")
@@ -77,7 +79,7 @@ Partial Public Class DM6
                 PRFport(4).WriteLine(vbCr & "ATSP0")
                 Threading.Thread.Sleep(CInt(PRFrate(4) * 1000))
                 PRFport(4).WriteLine("ATE0")
-                PRFinit(PRFd) = FOBD.TBinit.Text
+                PRFinit(4) = FOBD.TBinit.Text
                 ' Init text is wrapped in CRs so it is sent as its own command line.
                 If FOBD.TBinit.Text <> "" Then PRFport(4).Write(vbCr & FOBD.TBinit.Text & vbCr)
                 OBD = True
@@ -205,6 +207,7 @@ Partial Public Class DM6
         End If
     End Sub
     Private Sub OBDSend() Handles FOBD.OBDSend ' does on a button
+        If Not PRFport(4).IsOpen Then Exit Sub ' a closed port can't be written
         PRFport(4).Write(vbCr)
         Threading.Thread.Sleep(100) ''Clean up tasks
 
@@ -293,17 +296,17 @@ Partial Public Class DM6
                                 Case "8", "9"
                                     recs = recs & " B" & Chr(Asc(Mid(OBDHex(p), 1, 1)) - 8) & Mid(OBDHex(p), 2, 1) & OBDHex(p + 1)
                                 Case "A"
-                                    recs = recs & " B3" & Mid(OBDHex(p), 2, 1) & OBDHex(p + 1)
+                                    recs = recs & " B2" & Mid(OBDHex(p), 2, 1) & OBDHex(p + 1)
                                 Case "B"
-                                    recs = recs & " B4" & Mid(OBDHex(p), 2, 1) & OBDHex(p + 1)
+                                    recs = recs & " B3" & Mid(OBDHex(p), 2, 1) & OBDHex(p + 1)
                                 Case "C"
-                                    recs = recs & " U1" & Mid(OBDHex(p), 2, 1) & OBDHex(p + 1)
+                                    recs = recs & " U0" & Mid(OBDHex(p), 2, 1) & OBDHex(p + 1)
                                 Case "D"
-                                    recs = recs & " U2" & Mid(OBDHex(p), 2, 1) & OBDHex(p + 1)
+                                    recs = recs & " U1" & Mid(OBDHex(p), 2, 1) & OBDHex(p + 1)
                                 Case "E"
-                                    recs = recs & " U3" & Mid(OBDHex(p), 2, 1) & OBDHex(p + 1)
+                                    recs = recs & " U2" & Mid(OBDHex(p), 2, 1) & OBDHex(p + 1)
                                 Case "F"
-                                    recs = recs & " U4" & Mid(OBDHex(p), 2, 1) & OBDHex(p + 1)
+                                    recs = recs & " U3" & Mid(OBDHex(p), 2, 1) & OBDHex(p + 1)
                             End Select
                             Console.WriteLine(recs)
                         Next
@@ -330,7 +333,7 @@ Partial Public Class DM6
     End Sub
     Private Sub obdclearerr() Handles FOBD.OBDClrErr
         Dim newob As Boolean = OBD
-        If MsgBox("You sure you want to erase the Error codes, and other temporary info?", MsgBoxStyle.YesNo, "OBD CLEAR CODES") = MsgBoxResult.Yes Then
+        If PRFport(4).IsOpen AndAlso MsgBox("You sure you want to erase the Error codes, and other temporary info?", MsgBoxStyle.YesNo, "OBD CLEAR CODES") = MsgBoxResult.Yes Then
             ' OBD II Mode 04 (Clear Error & Code)
             OBD = False
             PRFport(4).Write(vbCr)

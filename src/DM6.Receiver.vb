@@ -19,6 +19,7 @@ Partial Public Class DM6
     Dim WithEvents CANport3 As System.IO.Ports.SerialPort
     Dim WithEvents CANport4 As System.IO.Ports.SerialPort
     Dim WithEvents sptmp As System.IO.Ports.SerialPort
+    Dim RxBusy As Integer ' 1 while a Receiver body runs
 
     ''' <summary>
     ''' Runs on a worker thread for each DataReceived event. Each line read also moves at most one
@@ -30,8 +31,9 @@ Partial Public Class DM6
         tmp = "                      "
         Dim tmpb As String
         tmpb = " "
-        ' Detached until the end so overlapping events don't run this body at the same time. It is
-        ' re-attached at the end.
+        ' Detaching cannot stop events already dispatched, so RxBusy lets one body run at a time:
+        ' an event that finds it set returns at once. The handler is re-attached at the end.
+        If Threading.Interlocked.Exchange(RxBusy, 1) = 1 Then Exit Sub
         RemoveHandler COMport.DataReceived, AddressOf Receiver ' So the sub is "single-thread"
         If SEREnab Then
             Try
@@ -58,7 +60,8 @@ Partial Public Class DM6
                 Me.Invoke(New MethodInvoker(AddressOf at))
             Catch ex As Exception       ' INVOKE - this command cannot be executed by the thread 
                 rxtxt = "SerCom Error"
-                BCom.BackColor = butcol2
+                ' Receiver runs on the port's thread, so the colour is set on the UI thread.
+                If IsHandleCreated Then BeginInvoke(New MethodInvoker(Sub() BCom.BackColor = butcol2))
             End Try
         End If
 
@@ -128,6 +131,7 @@ Partial Public Class DM6
         End If
 
         AddHandler Me.COMport.DataReceived, AddressOf Receiver
+        RxBusy = 0
     End Sub
 
     Private Sub SenDC6(ByVal CS As String)

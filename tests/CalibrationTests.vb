@@ -26,7 +26,8 @@ Public Class CalibrationTests
         Harness.Start()
         Try
             Load(Changed("HistoGraf,2", "HistoGraf,3", "HistoSep,False", "HistoSep,True", "DeltaTime,0.2", "DeltaTime,0.5",
-                         "TtlButton, 1", "TtlButton, 3", "Math, 0, 0, 1, 0, 0, 0", "Math, 2, 0, 1, 3, 8, 0", "MathDif,False", "MathDif,True"))
+                         "TtlButton, 1", "TtlButton, 3", "Math, 0, 0, 1, 0, 0, 0", "Math, 2, 0, 1, 3, 8, 0", "MathDif,False", "MathDif,True",
+                         "CompISO,False", "CompISO,True"))
             Ui(Sub()
                    Assert.Equal("Trq Dyno1", Ctl("LHY1").Text)
                    Assert.False(Ctl("Chart1").Visible)
@@ -37,6 +38,13 @@ Public Class CalibrationTests
                    Assert.Equal(3, GetF("MOP")(1))
                    Assert.Equal(8, GetF("Mch2")(1))
                    Assert.True(GetF("MDif2")(1))
+               End Sub)
+            ' ISO compensation below 0 degrees: (99 / (99 - 0.6 * 50 / 100)) ^ 1.2 * (268 / 298) ^ 0.6.
+            Ui(Sub()
+                   Dim a = CType(GetF("A"), Single())
+                   a(23) = -5 : a(24) = 99 : a(25) = 50
+                   CallM("main", Nothing, Nothing)
+                   Assert.Equal("Fact: 0.942", Ctl("Lcomp", GetF("Fcals")).Text)
                End Sub)
         Finally
             Load("C:\Focus\DM6Cal.CSV")

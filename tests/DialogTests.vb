@@ -27,6 +27,14 @@ Public Class ComDialogTests
                Assert.Equal("CLOSED", Ctl("LSTAT", fc).Text)
                fc.Hide() : SetF("ComBR", br0)
            End Sub)
+        ' The start's link to a port that does not open asks for another; when that one does not
+        ' open either, the link stays closed and the program goes on.
+        Ui(Sub() SetF("ComP", 97))
+        Assert.Contains("Enter New Com Port Number", RunThrough(Sub() CallM("opencoms"), "98", ""))
+        Ui(Sub()
+               Assert.Equal(98, GetF("ComP")) : Assert.False(CType(GetF("COMport"), Ports.SerialPort).IsOpen)
+               SetF("ComBR", br0)
+           End Sub)
     End Sub
 End Class
 

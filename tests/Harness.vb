@@ -107,12 +107,18 @@ Public Module Harness
     Public Function ClickThrough(name As String, frm As Object) As List(Of String)
         Return RunThrough(Sub() Btn(name, frm).PerformClick())
     End Function
-    ''' <summary>As ClickThrough, for any action on the UI thread.</summary>
-    Public Function RunThrough(act As Action) As List(Of String)
+    ''' <summary>
+    ''' As ClickThrough, for any action on the UI thread; input boxes take the next of answers, and
+    ''' an exception of the action is thrown here (Mono keeps those of BeginInvoke to itself).
+    ''' </summary>
+    Public Function RunThrough(act As Action, ParamArray answers() As String) As List(Of String)
+        Dim left As New Queue(Of String)(answers), thrown As Exception = Nothing
         Dim texts As New List(Of String), done As New ManualResetEventSlim(False)
         Form.BeginInvoke(New Action(Sub()
                                         Try
                                             act()
+                                        Catch ex As Exception
+                                            thrown = ex
                                         Finally
                                             done.Set()
                                         End Try
@@ -121,10 +127,12 @@ Public Module Harness
             Ui(Sub()
                    For Each box In Application.OpenForms.Cast(Of Form).Where(Function(f) f.Modal AndAlso f IsNot Form).ToList()
                        texts.Add(BoxText(box))
-                       box.Close()
+                       Dim tb = box.Controls.OfType(Of TextBox).FirstOrDefault()
+                       If tb IsNot Nothing AndAlso left.Count > 0 Then tb.Text = left.Dequeue() : box.AcceptButton.PerformClick() Else box.Close()
                    Next
                End Sub)
         Loop
+        If thrown IsNot Nothing Then Throw New InvalidOperationException("the action threw", thrown)
         Return texts
     End Function
 

@@ -255,8 +255,16 @@ Public Class JoinTests
                CType(GetF("AOPre"), Single())(aoc) = 25 : Btn("BAO").PerformClick() : Btn("BPreTtl", fa).PerformClick()
                Assert.Equal(25, CType(Ctl("TrkAna", fa), TrackBar).Value)
                SetF("SC", "") : CallM("main", Nothing, Nothing) : Assert.Equal("O25", GetF("SC"))
+               ' Protocol 1 sends the output main computed (here following channel 41) as four hex
+               ' digits of 100 %; above 100 it sends 100.
+               SetF("Prot", 1) : CType(GetF("AOMode"), Integer())(aoc) = 2 : CType(GetF("AOCf"), Integer())(aoc) = 41
+               For Each c In {({20.0F, "O13333"}), ({150.0F, "O1FFFF"})}
+                   CType(GetF("raw"), Single())(41) = c(0)
+                   SetF("SC", "") : CallM("main", Nothing, Nothing) : Assert.Equal(c(1), GetF("SC"))
+               Next
+               SetF("Prot", 0) : CType(GetF("raw"), Single())(41) = 0
                Btn("BAO").PerformClick()
-               For Each n In {"AOMode", "AOCf", "AOP", "AOPre"} : Array.Clear(CType(GetF(n), Array), aoc, 1) : Next
+               For Each n In {"AOMode", "AOCf", "AOP", "AOPre", "AOTmp", "AOTmpo"} : Array.Clear(CType(GetF(n), Array), aoc, 1) : Next
            End Sub)
     End Sub
 

@@ -237,11 +237,22 @@ Public Class PeripheralTests
                CType(Fobd("CB3"), ComboBox).SelectedIndex = 2 ' Coolant T, 05
                CType(Fobd("Bsave"), Button).PerformClick()
                Btn("Bobd").PerformClick()
+               ' The fuel scale's dialog opened after the OBD window keeps its own init text.
+               Fobd("TBinit").Text = "ATH0"
+               Btn("Bfuel").PerformClick() : CType(GetF("Fusb"), Form).Hide()
            End Sub)
         Dim obd As Form = CType(GetF("FOBD"), Form)
         Try
+            ' SEND and CLEAR before the port is open do nothing.
+            Assert.Empty(RunThrough(ClickObd("Bsend")))
+            Assert.Empty(RunThrough(ClickObd("Bclear")))
             Ui(ClickObd("Bconol"))
             Assert.Contains("ATSP0", Heard("ATE0"))
+            Ui(Sub()
+                   Assert.Equal("", CType(GetF("PRFinit"), String())(1)) : Assert.Equal("ATH0", CType(GetF("PRFinit"), String())(4))
+                   ' The rate chosen in the dialog (38400 from the calibration file) is the port's.
+                   Assert.Equal(38400, CType(GetF("PRFport4"), SerialPort).BaudRate)
+               End Sub)
             Heard("010C0D05" & vbCr)
             Send("41 0C 1A F8 0D 32 05 7B " & vbCr & vbCr & ">")
             Assert.True(WaitFor(Function() Raw(49) = 1726 AndAlso Raw(50) = 50 AndAlso Raw(51) = 83), "first " & Ui(Function() Raw(49) & " " & Fobd("TBIn").Text))
@@ -255,9 +266,9 @@ Public Class PeripheralTests
             Ui(Sub() Btn("Bobd").PerformClick())
             Form.BeginInvoke(ClickObd("Bcheck"))
             Heard("0101" & vbCr)
-            Send("41 01 83 07 E5 00 " & vbCr & vbCr & ">")
+            Send("41 01 85 07 E5 00 " & vbCr & vbCr & ">")
             Heard("03" & vbCr)
-            Send("43 01 33 53 21 81 07 " & vbCr & vbCr & ">")
+            Send("43 01 33 53 21 81 07 A1 07 C0 01 " & vbCr & vbCr & ">")
             Dim box As Form = Nothing
             Assert.True(WaitFor(Function()
                                     box = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Text = "OBD ERRORS")
@@ -265,12 +276,13 @@ Public Class PeripheralTests
                                 End Function, 15000))
             Dim msg = Ui(Function() BoxText(box))
             Ui(Sub() box.Close())
-            Assert.Contains("MIL: 1 Errors: 3", msg)
-            Assert.Contains("P0133 C1321 B0107", msg)
+            Assert.Contains("MIL: 1 Errors: 5", msg)
+            ' The first digit's top two bits pick P, C, B or U and the next two the code's first digit.
+            Assert.Contains("P0133 C1321 B0107 B2107 U0001", msg)
         Finally
             Ui(Sub()
                    If CType(GetF("PRFport4"), SerialPort).IsOpen Then ClickObd("Bconol")()
-                   obd.Hide()
+                   obd.Hide() : CType(GetF("PRFinit"), String())(4) = ""
                End Sub)
         End Try
     End Sub
@@ -317,6 +329,14 @@ Public Class PeripheralTests
             Assert.Equal("S6" & vbCr & "O" & vbCr, Heard("O" & vbCr))
             Send("T18FEF1008AABB1234CCDDEEFF" & vbCr)
             Assert.True(WaitFor(Function() Raw(57) = &H1234))
+            ' Frames shorter than the channel's bytes put a CR and the next frame in its range: the
+            ' channel keeps its value and the cycle goes on without an error.
+            Dim errs = Errors.Count
+            Send("T18FEF1002AABB" & vbCr & "T18FEF1002AABB" & vbCr)
+            Thread.Sleep(300)
+            Assert.True(WaitFor(Function() CType(GetF("CANport2"), SerialPort).BytesToRead = 0))
+            Assert.Equal(errs, Errors.Count)
+            Assert.Equal(&H1234, Ui(Function() Raw(57)))
             Ui(Sub() setup(True))
             Send("T18FEF1008AABB5678CCDDEEFF" & vbCr)
             Assert.True(WaitFor(Function() Raw(57) = &H7856))
